@@ -1,0 +1,4 @@
+Partial Class frmGeneral
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmSections
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdClose As Button
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents nudS5NdSize As NumericUpDown
+    Friend WithEvents cboS5NdStyle As ComboBox
+    Friend WithEvents cboS5NdFont As ComboBox
+    Friend WithEvents nudS5AmPmSize As NumericUpDown
+    Friend WithEvents cboS5AmPmStyle As ComboBox
+    Friend WithEvents cboS5AmPmFont As ComboBox
+    Friend WithEvents nudS5TmSize As NumericUpDown
+    Friend WithEvents cboS5TmStyle As ComboBox
+    Friend WithEvents cboS5TmFont As ComboBox
+    Friend WithEvents cboS5TmInk As ComboBox
+    Friend WithEvents cboS5Image As ComboBox
+    Friend WithEvents nudS5Size As NumericUpDown
+    Friend WithEvents cboS5Style As ComboBox
+    Friend WithEvents chkS5Show As CheckBox
+    Friend WithEvents txtS5Title As TextBox
+    Friend WithEvents cboS5Font As ComboBox
+    Friend WithEvents cboS5Paper As ComboBox
+    Friend WithEvents cboS5Ink As ComboBox
+    Friend WithEvents nudS4NdSize As NumericUpDown
+    Friend WithEvents cboS4NdStyle As ComboBox
+    Friend WithEvents cboS4NdFont As ComboBox
+    Friend WithEvents nudS4AmPmSize As NumericUpDown
+    Friend WithEvents cboS4AmPmStyle As ComboBox
+    Friend WithEvents cboS4AmPmFont As ComboBox
+    Friend WithEvents nudS4TmSize As NumericUpDown
+    Friend WithEvents cboS4TmStyle As ComboBox
+    Friend WithEvents cboS4TmFont As ComboBox
+    Friend WithEvents cboS4TmInk As ComboBox
+    Friend WithEvents cboS4Image As ComboBox
+    Friend WithEvents nudS4Size As NumericUpDown
+    Friend WithEvents cboS4Style As ComboBox
+    Friend WithEvents chkS4Show As CheckBox
+    Friend WithEvents txtS4Title As TextBox
+    Friend WithEvents cboS4Font As ComboBox
+    Friend WithEvents cboS4Paper As ComboBox
+    Friend WithEvents cboS4Ink As ComboBox
+    Friend WithEvents nudS3NdSize As NumericUpDown
+    Friend WithEvents cboS3NdStyle As ComboBox
+    Friend WithEvents cboS3NdFont As ComboBox
+    Friend WithEvents nudS3AmPmSize As NumericUpDown
+    Friend WithEvents cboS3AmPmStyle As ComboBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmSections
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboS3AmPmFont As System.Windows.Forms.ComboBox
+    Friend WithEvents nudS3TmSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS3TmStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS3TmFont As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS3TmInk As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS3Image As System.Windows.Forms.ComboBox
+    Friend WithEvents nudS3Size As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS3Style As System.Windows.Forms.ComboBox
+    Friend WithEvents chkS3Show As System.Windows.Forms.CheckBox
+    Friend WithEvents txtS3Title As System.Windows.Forms.TextBox
+    Friend WithEvents cboS3Font As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS3Paper As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS3Ink As System.Windows.Forms.ComboBox
+    Friend WithEvents nudS2NdSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS2NdStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2NdFont As System.Windows.Forms.ComboBox
+    Friend WithEvents nudS2AmPmSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS2AmPmStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2AmPmFont As System.Windows.Forms.ComboBox
+    Friend WithEvents nudS2TmSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS2TmStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2TmFont As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2TmInk As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2Image As System.Windows.Forms.ComboBox
+    Friend WithEvents nudS2Size As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS2Style As System.Windows.Forms.ComboBox
+    Friend WithEvents chkS2Show As System.Windows.Forms.CheckBox
+    Friend WithEvents txtS2Title As System.Windows.Forms.TextBox
+    Friend WithEvents cboS2Font As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2Paper As System.Windows.Forms.ComboBox
+    Friend WithEvents cboS2Ink As System.Windows.Forms.ComboBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents nudS1NdSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS1NdStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents cboS1NdFont As System.Windows.Forms.ComboBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents nudS1AmPmSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboS1AmPmStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents cboS1AmPmFont As System.Windows.Forms.ComboBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents nudS1TmSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents cboS1TmStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents cboS1TmFont As System.Windows.Forms.ComboBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+End Class
