@@ -116,8 +116,8 @@ Partial Public Class frmMessages
 		Dim cfg As Drawing.Color
 
 		'Set background.
-		col = mLibrary.GetColor(cboMsgPaper.Text)
-		cfg = mLibrary.GetColor(cboMsgInk.Text)
+		col = mLibrary.GetColourValue(cboMsgPaper.Text)
+		cfg = mLibrary.GetColourValue(cboMsgInk.Text)
 		cboMsgPaper.BackColor = col
 		cboMsgPaper.ForeColor = cfg
 

@@ -1,0 +1,41 @@
+-- system.dat's schema: the prayer times of each day and the messages shown on the display.
+CREATE TABLE Times (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Date DATETIME,
+    Day INTEGER DEFAULT 0,
+    Mth INTEGER DEFAULT 0,
+    Yr INTEGER DEFAULT 0,
+    S1h TEXT, S1m TEXT,
+    S2h TEXT, S2m TEXT,
+    S3h TEXT, S3m TEXT,
+    S4h TEXT, S4m TEXT,
+    S5h TEXT, S5m TEXT,
+    S6h TEXT, S6m TEXT
+);
+CREATE TABLE Messages (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Active TEXT,
+    Deft TEXT,
+    Title TEXT,
+    Message TEXT,
+    MsgTy TEXT,
+    Font TEXT,
+    Style TEXT,
+    Size INTEGER DEFAULT 0,
+    Align TEXT,
+    Ink TEXT,
+    Paper TEXT,
+    StartDate DATETIME,
+    StartTime DATETIME,
+    EndNever TEXT,
+    EndDate DATETIME,
+    EndTime DATETIME,
+    Days TEXT,
+    DisplayType TEXT,
+    DisplayScroll TEXT,
+    ScrollSpeed INTEGER DEFAULT 0,
+    DisplayFor INTEGER DEFAULT 0,
+    Interval INTEGER DEFAULT 0,
+    Filename TEXT,
+    SpecificDtTm TEXT
+);
