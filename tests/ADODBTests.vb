@@ -1,13 +1,7 @@
-Imports System.Reflection
 Imports GarraLor.mIslamicPrayerClockDisplay
 
 ''' <summary>The stand-in's translation of Jet's SQL, through the programs' own SQL.</summary>
 Public Class ADODBTests
-    Private Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Dim t As Type = If(TypeOf target Is Type, target, target.GetType())
-        Return t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).Invoke(If(TypeOf target Is Type, Nothing, target), args)
-    End Function
-
     <Fact>
     Public Sub GetTimes_FindsTodayAndTomorrowBetweenDateLiterals()
         goDBConnection = NewDatabase()

@@ -16,6 +16,15 @@ Module TestData
         Return conn
     End Function
 
+    ''' <summary>JTConfig pointed at a copy of the shipped config.ini and a new system.dat.</summary>
+    Public Function NewJTConfigFiles() As ADODB.Connection
+        Dim conn As ADODB.Connection = NewDatabase()
+        JT_Config.mDALVAZAConfig.gsDBCString = conn.ConnectionString
+        JT_Config.mDALVAZAConfig.gsIniFile = IO.Path.Combine(NewFolder(), "config.ini")
+        IO.File.Copy(IO.Path.Combine(AppContext.BaseDirectory, "config.ini"), JT_Config.mDALVAZAConfig.gsIniFile)
+        Return conn
+    End Function
+
     ''' <summary>Adds a Times row for dDate through the stand-in, as frmTimes' AddNewDate does.</summary>
     Public Sub AddTimes(ByVal conn As ADODB.Connection, ByVal dDate As Date, ByVal iDay As Integer, ByVal ParamArray sTimes() As String)
         Dim rs As New ADODB.Recordset
@@ -30,4 +39,29 @@ Module TestData
         rs.Update()
         rs.Close()
     End Sub
+
+    Public Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf target Is Type, target, target.GetType())
+        Return t.GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static).Invoke(If(TypeOf target Is Type, Nothing, target), args)
+    End Function
 End Module
+
+''' <summary>Answers OK to each message box the program shows while it lives, and keeps their captions.</summary>
+Public Class MessageBoxAnswerer
+    Implements IDisposable
+    Private WithEvents mTimer As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+    Public ReadOnly Captions As New List(Of String)
+
+    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+        For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
+                Captions.Add(f.Text)
+                f.DialogResult = Windows.Forms.DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mTimer.Dispose()
+    End Sub
+End Class

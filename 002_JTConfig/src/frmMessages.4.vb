@@ -164,7 +164,7 @@ Partial Public Class frmMessages
         ' every box as it was.
         If mClip.Days <> "" Then            'This says: at least one day is set
             'start cycle through the days
-            Dim aryDays As String() = Split(mClip.Days, ",")    'Split the days into 0-based array 
+            Dim aryDays As String() = Array.ConvertAll(mClip.Days.ToCharArray(), Function(c) CStr(c))    'Split the days into 0-based array 
             For i As Integer = 0 To UBound(aryDays)
                 Select Case aryDays(i)
                     Case "0"
@@ -203,7 +203,7 @@ Partial Public Class frmMessages
 
 #End Region
 #Region "Message Paramters"
-    Private Sub chkMsgPanelScroll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkMsgPanelScroll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMsgPanelScroll.Click
 
         If txtMsgID.Text = "" Then Exit Sub
         UpdateMessage("DisplayScroll", IIf(chkMsgPanelScroll.Checked, "Y", "N"), Val(txtMsgID.Text), "S")
@@ -215,7 +215,7 @@ Partial Public Class frmMessages
     End Sub
 
 
-    Private Sub txtMsg_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMsg_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMsg.LostFocus
         Dim tmp As String
 
         If Len(txtMsg.Text) > 0 Then ShowPreview()
@@ -257,7 +257,7 @@ Partial Public Class frmMessages
     Private Sub txtMsg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMsg.TextChanged
         lblCount.Text = MsgSize()
     End Sub
-    Private Sub nudScrollSpeed_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudScrollSpeed_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudScrollSpeed.LostFocus
         UpdateMessage("ScrollSpeed", nudScrollSpeed.Value, Val(txtMsgID.Text), "S")
     End Sub
 

@@ -41,7 +41,7 @@ Partial Public Class frmSections
         cboS3NdStyle.Enabled = chkEnableND.Checked
         ' Areas are handled in order from 1 to 6, three controls each. A new area needs its own
         ' three lines here.
-        nudS4NdSize.Enabled = chkEnableND.Checked
+        nudS3NdSize.Enabled = chkEnableND.Checked
         cboS4NdFont.Enabled = chkEnableND.Checked
         cboS4NdStyle.Enabled = chkEnableND.Checked
         nudS4NdSize.Enabled = chkEnableND.Checked

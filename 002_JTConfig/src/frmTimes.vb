@@ -387,9 +387,9 @@ Looper:
             iCGrp = Char2Num(sCharNames, sLn.Substring(0, 1))
             iCArr = Char2Num(sCharNames, sLn.Substring(1, 1))
             sYr = Char2Num(sCharNames, sLn.Substring(2, 1))
-            sYr += Char2Num(sCharNames, sLn.Substring(3, 1))
-            sYr += Char2Num(sCharNames, sLn.Substring(4, 1))
-            sYr += Char2Num(sCharNames, sLn.Substring(5, 1))
+            sYr &= Char2Num(sCharNames, sLn.Substring(3, 1))
+            sYr &= Char2Num(sCharNames, sLn.Substring(4, 1))
+            sYr &= Char2Num(sCharNames, sLn.Substring(5, 1))
             sNarray = Val(sYr) + 1
             dStart = CDate("" & iCGrp & "/" & iCArr & "/" & sYr)
 
@@ -410,9 +410,9 @@ Looper:
             iCArr = Char2Num(sCharNames, sLn.Substring(7, 1))
 
             sTmStr = Char2Num(sCharNames, sLn.Substring(8, 1))
-            sTmStr += Char2Num(sCharNames, sLn.Substring(9, 1))
-            sTmStr += Char2Num(sCharNames, sLn.Substring(10, 1))
-            sTmStr += Char2Num(sCharNames, sLn.Substring(11, 1))
+            sTmStr &= Char2Num(sCharNames, sLn.Substring(9, 1))
+            sTmStr &= Char2Num(sCharNames, sLn.Substring(10, 1))
+            sTmStr &= Char2Num(sCharNames, sLn.Substring(11, 1))
 
             iYr = Val(sTmStr) : sLn = sLn.Substring(12) : iDays = sLn.Length()
             ' The first date is written before the loop. Each pass then moves on exactly one day.
@@ -431,8 +431,8 @@ Looper:
                     sLn = sLn.Substring(3)
                 End If
                 If iDoW = 36 Then
-                    sTmStr = Char2Num(sCharNames, (sLn.Substring(0, 1))) : sTmStr += Char2Num(sCharNames, (sLn.Substring(1, 1)))
-                    sTmStr += Char2Num(sCharNames, (sLn.Substring(2, 1))) : sTmStr += Char2Num(sCharNames, (sLn.Substring(3, 1)))
+                    sTmStr = Char2Num(sCharNames, (sLn.Substring(0, 1))) : sTmStr &= Char2Num(sCharNames, (sLn.Substring(1, 1)))
+                    sTmStr &= Char2Num(sCharNames, (sLn.Substring(2, 1))) : sTmStr &= Char2Num(sCharNames, (sLn.Substring(3, 1)))
                     iYr = Val(sTmStr) : sLn = sLn.Substring(4)
                 End If
                 ' Values not replaced by this entry are carried over from the day before.
