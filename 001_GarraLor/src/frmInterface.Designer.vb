@@ -271,12 +271,12 @@ Partial Public Class frmInterface
         '
         'pnlDates
         '
-        Me.pnlDates.Controls.Add(Me.lblJulian)
-        Me.pnlDates.Controls.Add(Me.lblDate2)
-        Me.pnlDates.Controls.Add(Me.lblDate)
         Me.pnlDates.Controls.Add(Me.cmdTest)
         Me.pnlDates.Controls.Add(Me.cmdLoadIni)
         Me.pnlDates.Controls.Add(Me.lblClock)
+        Me.pnlDates.Controls.Add(Me.lblJulian)
+        Me.pnlDates.Controls.Add(Me.lblDate2)
+        Me.pnlDates.Controls.Add(Me.lblDate)
         Me.pnlDates.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlDates.Height = 90
         Me.pnlDates.Name = "pnlDates"
@@ -312,18 +312,16 @@ Partial Public Class frmInterface
         '
         'pnlTimeBar
         '
+        Me.pnlTimeBar.Controls.Add(Me.lblDigitalClock)
         Me.pnlTimeBar.Controls.Add(Me.lblPrayerTime)
         Me.pnlTimeBar.Controls.Add(Me.lblPTAmPm)
-        Me.pnlTimeBar.Controls.Add(Me.lblDigitalClock)
         Me.pnlTimeBar.Controls.Add(Me.lblDCAmPm)
         Me.pnlTimeBar.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlTimeBar.Height = 50
         Me.pnlTimeBar.Name = "pnlTimeBar"
-        Me.lblDigitalClock.Dock = System.Windows.Forms.DockStyle.Left
+        Me.lblDigitalClock.AutoSize = True
         Me.lblDigitalClock.Name = "lblDigitalClock"
-        Me.lblDigitalClock.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.lblDigitalClock.Width = 200
-        Me.lblDCAmPm.Dock = System.Windows.Forms.DockStyle.Left
+        Me.lblDCAmPm.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblDCAmPm.Name = "lblDCAmPm"
         Me.lblDCAmPm.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.lblDCAmPm.Width = 50

@@ -136,4 +136,17 @@ Partial Public Class frmInterface
         InitializeComponent()
     End Sub
 
+    Private Sub frmInterface_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        goDBConnection = New ADODB.Connection
+        goDBConnection.ConnectionString = gsDBCString
+        goDBConnection.Open()
+        mbABRT = IsABRT()
+        ' Test mode's clock moves this many minutes each second.
+        gAppConfig.APP_TestSpeed = 1
+        LoadSettings()
+        SetTime()
+        ApplySettings()
+        tmrPryrNtice.Enabled = True
+    End Sub
+
 End Class

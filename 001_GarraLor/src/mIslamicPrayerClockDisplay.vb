@@ -70,6 +70,7 @@ Module mIslamicPrayerClockDisplay
         Dim DT2_Paper As System.Drawing.Color
         Dim DT2_Size As String
         Dim DT2_Style As String
+        Dim DT2_Format As String
 
         Dim CLK_Face As String
         Dim CLK_Picture As String
@@ -110,6 +111,7 @@ Module mIslamicPrayerClockDisplay
         Dim CLK_Centre_Ink As System.Drawing.Color
         Dim CLK_Centre_Radius As String
         Dim CLK_Centre_Style As String
+        Dim CLK_Centre_Show As Boolean
 
         Dim CLK_Date As Date
         Dim CLK_Hour As Integer
@@ -137,6 +139,7 @@ Module mIslamicPrayerClockDisplay
         Dim DCL_Size As String
         Dim DCL_Seconds As Boolean
         Dim DCL_Style As String
+        Dim DCL_Location As String
 
         Dim TmPanel() As cTmPanel
     End Structure
@@ -444,7 +447,7 @@ Module mIslamicPrayerClockDisplay
         gAppConfig.GEN_ShowNextTime = RdINI("General", "Show-Next-Time", gsINIFile) & ""
         ' Values below 1 are raised to 1.
         If gAppConfig.GEN_ShowNextTime < 1 Then gAppConfig.GEN_ShowNextTime = 1
-        gAppConfig.GEN_DateFormat = RdINI("General", "Date-Format", gsINIFile).Trim()
+        gAppConfig.GEN_DateFormat = RdINI("Date", "Format", gsINIFile).Trim()
         gAppConfig.GEN_Clock_Images = RdINI("General", "Clock-Images", gsINIFile)
         gAppConfig.GEN_Images_Location = RdINI("General", "Images", gsINIFile)
         gAppConfig.GEN_Enable_Next_Day = INI_Yes("General", "Enable-Next-Day", gsINIFile)
@@ -517,6 +520,7 @@ Module mIslamicPrayerClockDisplay
         gAppConfig.DT2_Font = V_Font(RdINI("Date2", "Font", gsINIFile))      'FontName
         gAppConfig.DT2_Size = V_FontSize("" & RdINI("Date2", "Size", gsINIFile))       'Font Size Used
         gAppConfig.DT2_Style = RdINI("Date2", "Style", gsINIFile)
+        gAppConfig.DT2_Format = RdINI("Date2", "Format", gsINIFile).Trim()
         gAppConfig.DT2_Ink = GetColourValue(RdINI("Date2", "Ink", gsINIFile))     'Ink
         gAppConfig.DT2_Paper = GetColourValue(RdINI("Date2", "Paper", gsINIFile))    'Paper
 
@@ -586,6 +590,7 @@ Module mIslamicPrayerClockDisplay
         gAppConfig.CLK_Centre_Ink = GetColourValue(RdINI("Clock", "Centre-Ink", gsINIFile))
         gAppConfig.CLK_Centre_Radius = RdINI("Clock", "Centre-Radius", gsINIFile)
         gAppConfig.CLK_Centre_Style = RdINI("Clock", "Centre-Style", gsINIFile)
+        gAppConfig.CLK_Centre_Show = INI_Yes("Clock", "Centre-Show", gsINIFile)
 
         '************************************************
         'Load Time-Bar Data
@@ -616,6 +621,7 @@ Module mIslamicPrayerClockDisplay
         gAppConfig.DCL_Paper = GetColourValue(RdINI("Digital Clock", "Paper", gsINIFile))     'Paper
         gAppConfig.DCL_Size = RdINI("Digital Clock", "Size", gsINIFile)      'Font Size Used
         gAppConfig.DCL_Style = RdINI("Digital Clock", "Style", gsINIFile)      'Font Style Used
+        gAppConfig.DCL_Location = RdINI("Digital Clock", "Location", gsINIFile)
         sTemp = RdINI("Digital Clock", "Seconds", gsINIFile)
         ' Only "yes", in any letter case, turns the seconds on. "Y" alone does not.
         gAppConfig.DCL_Seconds = (sTemp.ToUpper() = "YES")
@@ -909,6 +915,316 @@ Module mIslamicPrayerClockDisplay
     End Sub
 
     ''' <summary>
+    ''' Applies each setting that LoadSettings put into gAppConfig to the control it names, then
+    ''' loads today's times and runs the schedule once.
+    ''' </summary>
+    Public Sub ApplySettings()
+        Dim sTemp() As String
+        Dim i As Integer
+        With frmInterface
+            .Text = gAppConfig.GEN_Title
+            .ForeColor = gAppConfig.GEN_Ink
+            .BackColor = gAppConfig.GEN_Paper
+            .Font = New Font(gAppConfig.GEN_Font, .Font.Size)
+            .FormBorderStyle = IIf(gAppConfig.GEN_Show_Wdw_Title, FormBorderStyle.Sizable, FormBorderStyle.None)
+            sTemp = Split(gAppConfig.GEN_TopLeft & ",,", ",")
+            .Location = New Point(Val(sTemp(0)), Val(sTemp(1)))
+            sTemp = Split(gAppConfig.GEN_Size & ",,", ",")
+            If Val(sTemp(0)) > 0 And Val(sTemp(1)) > 0 Then .Size = New Size(Val(sTemp(0)), Val(sTemp(1)))
+
+            'Date lines
+            .lblDate.Font = FontType(gAppConfig.DT_Font, gAppConfig.DT_Style, gAppConfig.DT_Size)
+            .lblDate.ForeColor = gAppConfig.DT_Ink
+            .lblDate.BackColor = gAppConfig.DT_Paper
+            .lblDate2.Visible = gAppConfig.DT2_Show
+            .lblDate2.Font = FontType(gAppConfig.DT2_Font, gAppConfig.DT2_Style, gAppConfig.DT2_Size)
+            .lblDate2.ForeColor = gAppConfig.DT2_Ink
+            .lblDate2.BackColor = gAppConfig.DT2_Paper
+
+            'Clock
+            .clkTime.BackColor = gAppConfig.CLK_Paper
+            sTemp = Split(gAppConfig.CLK_Size & ",,", ",")
+            If Val(sTemp(0)) > 0 Then .clkTime.Width = Val(sTemp(0))
+            Dim sFace As String = gAppConfig.GEN_Clock_Images & "\" & gAppConfig.CLK_Picture
+            .clkTime.FaceImage = If(gAppConfig.CLK_Picture <> "" And System.IO.File.Exists(sFace), Image.FromFile(sFace.Replace("\", "/")), Nothing)
+            .clkTime.SymbolText = gAppConfig.CLK_Symbols
+            .clkTime.SymbolColor = gAppConfig.CLK_Symbols_Ink
+            .clkTime.Font = FontType(gAppConfig.CLK_Symbols_Font, gAppConfig.CLK_Symbols_Style, V_FontSize("0" & gAppConfig.CLK_Symbols_Size))
+            ApplyHand(.clkTime.HourHand, gAppConfig.CLK_Hand_Hr_Show, gAppConfig.CLK_Hand_Hr_Ink, gAppConfig.CLK_Hand_Hr_Style, gAppConfig.CLK_Hand_Hr_Size, gAppConfig.CLK_Hand_Hr_Width)
+            ApplyHand(.clkTime.MinuteHand, gAppConfig.CLK_Hand_Mn_Show, gAppConfig.CLK_Hand_Mn_Ink, gAppConfig.CLK_Hand_Mn_Style, gAppConfig.CLK_Hand_Mn_Size, gAppConfig.CLK_Hand_Mn_Width)
+            ApplyHand(.clkTime.SecondHand, gAppConfig.CLK_Hand_Sc_Show, gAppConfig.CLK_Hand_Sc_Ink, gAppConfig.CLK_Hand_Sc_Style, gAppConfig.CLK_Hand_Sc_Size, gAppConfig.CLK_Hand_Sc_Width)
+            .clkTime.CentreColor = gAppConfig.CLK_Centre_Ink
+            .clkTime.CentreRadius = IIf(gAppConfig.CLK_Centre_Show, Val(gAppConfig.CLK_Centre_Radius), 0)
+            .clkTime.CentreStyle = If([Enum].IsDefined(GetType(AnalogClock.CentreStyle), "" & gAppConfig.CLK_Centre_Style), [Enum].Parse(GetType(AnalogClock.CentreStyle), "" & gAppConfig.CLK_Centre_Style), AnalogClock.CentreStyle.Regular)
+            ' The small markers' normal look, which SmallMarkers restores after each highlight.
+            gAppConfig.APP_CLC_SmallTikWidth = 1
+            gAppConfig.APP_CLC_SmallTikLength = 0.03
+            gAppConfig.APP_CLC_SmallTikColour = gAppConfig.CLK_Symbols_Ink
+            For i = 0 To 59
+                .clkTime.SmallMarkers(i).Width = gAppConfig.APP_CLC_SmallTikWidth
+                .clkTime.SmallMarkers(i).RelativeLength = gAppConfig.APP_CLC_SmallTikLength
+                .clkTime.SmallMarkers(i).Color = gAppConfig.APP_CLC_SmallTikColour
+            Next
+
+            'Time bar, prayer time and digital clock
+            .pnlTimeBar.BackColor = gAppConfig.TB_Paper
+            .pnlTimeBar.Visible = gAppConfig.TB_Show
+            .lblPrayerTime.Visible = gAppConfig.PT_Show
+            .lblPTAmPm.Visible = gAppConfig.PT_Show And gAppConfig.PT_AmPm
+            .lblPrayerTime.Font = FontType(gAppConfig.PT_Font, gAppConfig.PT_Style, V_FontSize("0" & gAppConfig.PT_Size))
+            .lblPTAmPm.Font = .lblPrayerTime.Font
+            .lblPrayerTime.ForeColor = gAppConfig.PT_Ink : .lblPTAmPm.ForeColor = gAppConfig.PT_Ink
+            .lblPrayerTime.BackColor = gAppConfig.PT_Paper : .lblPTAmPm.BackColor = gAppConfig.PT_Paper
+            .lblDigitalClock.Visible = gAppConfig.DCL_Show
+            .lblDCAmPm.Visible = gAppConfig.DCL_Show And gAppConfig.DCL_AmPm
+            .lblDigitalClock.Font = FontType(gAppConfig.DCL_Font, gAppConfig.DCL_Style, V_FontSize("0" & gAppConfig.DCL_Size))
+            .lblDCAmPm.Font = .lblDigitalClock.Font
+            .lblDigitalClock.ForeColor = gAppConfig.DCL_Ink : .lblDCAmPm.ForeColor = gAppConfig.DCL_Ink
+            .lblDigitalClock.BackColor = gAppConfig.DCL_Paper : .lblDCAmPm.BackColor = gAppConfig.DCL_Paper
+            sTemp = Split(gAppConfig.DCL_Location & ",,", ",")
+            .lblDigitalClock.Location = New Point(Val(sTemp(0)), Val(sTemp(1)))
+
+            'Sections
+            For i = 1 To 6
+                With .tblInterface.Controls("pnlSection" & i)
+                    Dim p As cTmPanel = gAppConfig.TmPanel(i)
+                    .Visible = p.Show
+                    .BackColor = p.Paper
+                    .Controls("lblS" & i & "Title").Text = p.Title
+                    .Controls("lblS" & i & "Title").Font = FontType(p.Font, p.Style, p.Size)
+                    .Controls("lblS" & i & "Title").ForeColor = p.Ink
+                    .Controls("lblS" & i & "Time").Font = FontType(p.Time_Font, p.Time_Style, p.Time_Size)
+                    .Controls("lblS" & i & "Time").ForeColor = p.Time_Ink
+                    .Controls("lblS" & i & "AmPm").Font = FontType(p.AmPm_Font, p.AmPm_Style, p.AmPm_Size)
+                    .Controls("lblS" & i & "AmPm").ForeColor = p.Time_Ink
+                    .Controls("lblS" & i & "AmPm").Visible = Not gAppConfig.GEN_Time24Hr
+                    .Controls("lblS" & i & "NextDay").Font = FontType(p.Day_Font, p.Day_Style, p.Day_Size)
+                    .Controls("lblS" & i & "NextDay").ForeColor = p.NextTime_Ink
+                    .Controls("lblS" & i & "NextDay").Visible = gAppConfig.GEN_Enable_Next_Day
+                    Dim pic As PictureBox = .Controls("picS" & i & "Image")
+                    Dim sImage As String = gAppConfig.GEN_Images_Location & "\" & p.Image.FileName
+                    pic.Image = If(p.Image.FileName <> "" And System.IO.File.Exists(sImage), Image.FromFile(sImage.Replace("\", "/")), Nothing)
+                    pic.Size = New Size(p.Image.Width, p.Image.Height)
+                    pic.Location = New Point(p.Image.PossitionHorizontal, p.Image.PossitionVertical)
+                End With
+            Next
+        End With
+
+        gAppConfig.APP_Today = -1
+        TimeChanged()
+    End Sub
+
+    Private Sub ApplyHand(ByVal oHand As AnalogClock.Hand, ByVal bShow As Boolean, ByVal clrInk As Color, ByVal sStyle As String, ByVal sSize As String, ByVal sWidth As String)
+        oHand.Visible = bShow
+        oHand.Color = clrInk
+        oHand.Style = IIf(UCase(Trim("" & sStyle)) = "POINTED", AnalogClock.HandStyle.Pointed, AnalogClock.HandStyle.Regular)
+        If Val(sSize) > 0 Then oHand.RelativeLength = Val(sSize) / 100
+        If Val(sWidth) > 0 Then oHand.Width = Val(sWidth)
+    End Sub
+
+    ''' <summary>Moves CLK_Date, CLK_Hour and CLK_Minute on by iMinutes, carrying as tmrClock_Tick does.</summary>
+    Public Sub AdvanceClock(ByVal iMinutes As Integer)
+        gAppConfig.CLK_Minute += iMinutes
+        If gAppConfig.CLK_Minute > 59 Then
+            gAppConfig.CLK_Minute = gAppConfig.CLK_Minute Mod 60
+            gAppConfig.CLK_Hour += 1
+            If gAppConfig.CLK_Hour > 23 Then
+                gAppConfig.CLK_Hour = 0
+                gAppConfig.CLK_Date = DateAdd(DateInterval.Day, 1, gAppConfig.CLK_Date)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The schedule at CLK_Date, CLK_Hour and CLK_Minute: a new day loads its times and dates; a
+    ''' panel whose time is GEN_ShowNextTime minutes past shows its next time and flashes; the
+    ''' prayer-time label shows the next prayer.
+    ''' </summary>
+    Public Sub TimeChanged()
+        Dim i As Integer
+        Dim iNow As Integer = gAppConfig.CLK_Hour * 60 + gAppConfig.CLK_Minute
+        Dim iNext As Integer = 0
+        Dim iNextMins As Integer = Integer.MaxValue
+        With frmInterface
+            If gAppConfig.APP_Today <> gAppConfig.CLK_Date.Day Then
+                GetTimes()
+                .lblDate.Text = DateLine(gAppConfig.DT_Date, gAppConfig.GEN_DateFormat)
+                .lblDate2.Text = DateLine(gAppConfig.DT2_Date, gAppConfig.DT2_Format)
+            End If
+
+            For i = 1 To 6
+                If gAppConfig.TmPanel(i).Show Then
+                    Dim iTime As Integer = TimeMinutes(gAppConfig.TmPanel(i).Time)
+                    Dim bToday As Boolean = iNow < iTime + gAppConfig.GEN_ShowNextTime
+                    If bToday <> gAppConfig.TmPanel(i).ShowingToday Then
+                        gAppConfig.TmPanel(i).ShowingToday = bToday
+                        If InStr(gAppConfig.APP_TimeUpd, CStr(i)) = 0 Then gAppConfig.APP_TimeUpd &= i
+                    End If
+                    Dim sTime As String = IIf(bToday, gAppConfig.TmPanel(i).Time, gAppConfig.TmPanel(i).NextTime)
+                    With .tblInterface.Controls("pnlSection" & i)
+                        .Controls("lblS" & i & "Time").Text = ShowTime(sTime, gAppConfig.GEN_Time24Hr)
+                        .Controls("lblS" & i & "AmPm").Text = IIf(TimeMinutes(sTime) < 720, gAppConfig.GEN_Am, gAppConfig.GEN_Pm)
+                        .Controls("lblS" & i & "Time").ForeColor = IIf(bToday, gAppConfig.TmPanel(i).Time_Ink, gAppConfig.TmPanel(i).NextTime_Ink)
+                        .Controls("lblS" & i & "NextDay").Text = IIf(bToday Or Not gAppConfig.GEN_Enable_Next_Day, "", _
+                            Split(gAppConfig.GEN_Days, ",")(gAppConfig.CLK_Date.AddDays(1).DayOfWeek))
+                    End With
+                    ' The next prayer is the first still to come today, else the first of tomorrow.
+                    Dim iMins As Integer = IIf(iTime > iNow, iTime - iNow, TimeMinutes(gAppConfig.TmPanel(i).NextTime) + 1440 - iNow)
+                    If iMins < iNextMins Then iNextMins = iMins : iNext = i
+                End If
+            Next
+
+            If iNext > 0 Then
+                Dim sTime As String = IIf(TimeMinutes(gAppConfig.TmPanel(iNext).Time) > iNow, gAppConfig.TmPanel(iNext).Time, gAppConfig.TmPanel(iNext).NextTime)
+                .lblPrayerTime.Text = gAppConfig.TmPanel(iNext).Title & " " & ShowTime(sTime, gAppConfig.PT_Format <> "12")
+                .lblPTAmPm.Text = IIf(TimeMinutes(sTime) < 720, gAppConfig.GEN_Am, gAppConfig.GEN_Pm)
+            End If
+
+            If gAppConfig.APP_TimeUpd <> "" Then
+                gAppConfig.APP_FlashTimeLeft = gAppConfig.GEN_FlashTime
+                If gAppConfig.GEN_FlashSpeed > 0 Then .tmrFlash.Interval = gAppConfig.GEN_FlashSpeed
+                .tmrFlash.Enabled = True
+            End If
+        End With
+    End Sub
+
+    ''' <summary>"hh:mm" with any one-character separator as minutes of the day.</summary>
+    Private Function TimeMinutes(ByVal sTime As String) As Integer
+        sTime = sTime & "     "
+        Return Val(sTime.Substring(0, 2)) * 60 + Val(sTime.Substring(3, 2))
+    End Function
+
+    ''' <summary>A time in 24-hour form or in 12-hour form, joined with GEN_Time_Separator.</summary>
+    Private Function ShowTime(ByVal sTime As String, ByVal b24Hr As Boolean) As String
+        Dim iMins As Integer = TimeMinutes(sTime)
+        Dim iHour As Integer = iMins \ 60
+        If Not b24Hr Then iHour = IIf(iHour Mod 12 = 0, 12, iHour Mod 12)
+        Return Format(iHour, "00") & gAppConfig.GEN_Time_Separator & Format(iMins Mod 60, "00")
+    End Function
+
+    ''' <summary>The date line of type J (Gregorian, in sFormat) or I (Islamic); blank for any other.</summary>
+    Private Function DateLine(ByVal sType As String, ByVal sFormat As String) As String
+        Select Case sType
+            Case "J"
+                Return Format(gAppConfig.CLK_Date, IIf(sFormat = "", "Long Date", sFormat))
+            Case "I"
+                Return (gAppConfig.APP_IslamicDay + gAppConfig.GEN_Islam_Dt_OffSet) & " " & _
+                    gAppConfig.GEN_IslamicMonths(gAppConfig.APP_IslamicMth) & " " & gAppConfig.APP_IslamicYr
+        End Select
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' The index in gMessageList of the next message due now, else -1. Due messages take turns,
+    ''' starting after the one last shown (glLastMsgID).
+    ''' </summary>
+    Public Function GetMessage() As Integer
+        Dim n As Integer = UBound(gMessageList) + 1
+        Dim dNow As Date = Now()
+        For k As Integer = 1 To n
+            Dim i As Integer = (glLastMsgID + k) Mod n
+            With gMessageList(i)
+                If Not .Active Or .IsDefault Or .Specific Then Continue For
+                If dNow.Date < .Dates.StartDate.Date Then Continue For
+                If Not .NeverEnd And dNow.Date > .Dates.FinishDate.Date Then Continue For
+                If dNow.TimeOfDay < .Dates.StartTime.TimeOfDay Or dNow.TimeOfDay > .Dates.FinishTime.TimeOfDay Then Continue For
+                If InStr("" & .Days, CStr(CInt(dNow.DayOfWeek))) = 0 Then Continue For
+                If .LastShown > dNow.AddMinutes(-.Interval) Then Continue For
+            End With
+            glLastMsgID = i
+            Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' The index of a specific message whose StartDate and StartTime fall in the current minute and
+    ''' that hasn't shown in that minute yet, else -1.
+    ''' </summary>
+    Public Function GetSpecificMessage() As Integer
+        Dim dMinute As Date = Now()
+        dMinute = New Date(dMinute.Year, dMinute.Month, dMinute.Day, dMinute.Hour, dMinute.Minute, 0)
+        For i As Integer = 0 To UBound(gMessageList)
+            With gMessageList(i)
+                If .Active And .Specific And .Dates.StartDate.Date = dMinute.Date And _
+                   .Dates.StartTime.Hour = dMinute.Hour And .Dates.StartTime.Minute = dMinute.Minute And .LastShown < dMinute Then
+                    glCurrentSpMsgID = i
+                    Return i
+                End If
+            End With
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' Shows message iIndex for its DisplayFor seconds: text in the message panel or full screen,
+    ''' an image or a PDF full screen. tmrShowMsg counts the seconds down and hides it.
+    ''' </summary>
+    Public Sub DisplayMessage(ByVal iIndex As Integer)
+        gMessageList(iIndex).LastShown = Now()
+        Dim m As tMessage = gMessageList(iIndex)
+        glDisplayPeriod = m.DisplayFor
+        gbMessageOnShow = True
+        gAppConfig.APP_DefaultMsg = False
+        With frmInterface
+            .lblFSMsg.Visible = False
+            .picImgMsg.Visible = False
+            .wbPDFMsg.Visible = False
+            Select Case UCase(m.Type)
+                Case "IMAGE"
+                    .picImgMsg.Image = If(System.IO.File.Exists(m.Filename), Image.FromFile(m.Filename.Replace("\", "/")), Nothing)
+                    .picImgMsg.Visible = True
+                    FullScreen()
+                Case "PDF"
+                    .wbPDFMsg.Navigate(m.Filename)
+                    .wbPDFMsg.Visible = True
+                    FullScreen()
+                Case Else
+                    If UCase(m.Display) = "F" Then
+                        .lblFSMsg.Text = m.Message.Replace("`", Chr(34))
+                        .lblFSMsg.Font = FontType(V_Font(m.Font), m.Style, IIf(m.Size > 0, m.Size, 12))
+                        .lblFSMsg.ForeColor = GetColourValue(m.Ink)
+                        .lblFSMsg.BackColor = GetColourValue(m.Paper)
+                        .lblFSMsg.TextAlign = If([Enum].IsDefined(GetType(ContentAlignment), "" & m.Alignment), [Enum].Parse(GetType(ContentAlignment), "" & m.Alignment), ContentAlignment.MiddleCenter)
+                        .lblFSMsg.Visible = True
+                        FullScreen()
+                    Else
+                        PanelMessage(m)
+                    End If
+            End Select
+            .tmrShowMsg.Enabled = True
+        End With
+    End Sub
+
+    ''' <summary>Shows the default message in the message panel until another message shows.</summary>
+    Public Sub DefaultMessage()
+        For i As Integer = 0 To UBound(gMessageList)
+            If gMessageList(i).Active And gMessageList(i).IsDefault Then
+                PanelMessage(gMessageList(i))
+                gAppConfig.APP_DefaultMsg = True
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Sub FullScreen()
+        frmInterface.tblInterface.Visible = False
+        frmInterface.pnlFullScreen.Visible = True
+        frmInterface.pnlFullScreen.BringToFront()
+        frmInterface.pnlTimeBar.Visible = gAppConfig.TB_Show
+    End Sub
+
+    ''' <summary>A text message in the message panel, scrolling at its Speed when Scroll is Y.</summary>
+    Private Sub PanelMessage(ByVal m As tMessage)
+        Dim sText As String = System.Net.WebUtility.HtmlEncode(m.Message.Replace("`", Chr(34))).Replace(vbCrLf, "<br>")
+        If UCase(m.Scroll) = "Y" Then sText = "<marquee scrollamount=""" & Math.Max(m.Speed, 1) & """>" & sText & "</marquee>"
+        Dim sStyle As String = "font-family:'" & V_Font(m.Font) & "';font-size:" & IIf(m.Size > 0, m.Size, 12) & "pt;color:" & m.Ink & ";background:" & m.Paper & _
+            IIf(UCase(m.Style) = "BOLD", ";font-weight:bold", "") & IIf(UCase(m.Style) = "ITALIC", ";font-style:italic", "")
+        frmInterface.wbMessage.DocumentText = "<html><body style=""margin:0;" & sStyle & """>" & sText & "</body></html>"
+        frmInterface.pnlMessage.Visible = True
+    End Sub
+
+    ''' <summary>
     ''' Adds the six section titles, read directly from the INI file, without clearing the list
     ''' first. Item 0 of the new entries is Section1.
     ''' </summary>
@@ -948,6 +1264,7 @@ Module mIslamicPrayerClockDisplay
         Dim Style As String
         Dim Title As String
         Dim Type As String
+        Dim LastShown As Date
     End Structure
     Public Structure tMessageDates
         Dim StartDate As Date
