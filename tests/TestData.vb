@@ -31,13 +31,33 @@ Module TestData
         rs.Open("SELECT * FROM Times WHERE ID = -1", conn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs.Fields("Date").Value = dDate
-        rs.Fields("Day").Value = iDay : rs.Fields("Mth").Value = 9 : rs.Fields("Yr").Value = 1448
+        rs.Fields("Day").Value = iDay : rs.Fields("Mth").Value = 6 : rs.Fields("Yr").Value = 1448
         For i As Integer = 1 To 6
             Dim t() As String = sTimes(i - 1).Split(":"c)
             rs.Fields("S" & i & "h").Value = t(0) : rs.Fields("S" & i & "m").Value = t(1)
         Next
         rs.Update()
         rs.Close()
+    End Sub
+
+    ''' <summary>GarraLor's window and settings from a copy of the shipped config.ini, on a new system.dat.</summary>
+    Public Function NewDisplay(ByVal ParamArray sIniLines() As String) As GarraLor.frmInterface
+        GarraLor.mIslamicPrayerClockDisplay.gsINIFile = IO.Path.Combine(NewFolder(), "config.ini")
+        IO.File.Copy(IO.Path.Combine(AppContext.BaseDirectory, "config.ini"), GarraLor.mIslamicPrayerClockDisplay.gsINIFile)
+        For Each sLine As String In sIniLines
+            Dim s() As String = sLine.Split("|"c)
+            GarraLor.mLibrary.WrINI(s(0), s(1), s(2), GarraLor.mIslamicPrayerClockDisplay.gsINIFile)
+        Next
+        GarraLor.mIslamicPrayerClockDisplay.goDBConnection = NewDatabase()
+        Return GarraLor.My.MyProject.Forms.frmInterface
+    End Function
+
+    Public Function GetPrivate(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(target)
+    End Function
+
+    Public Sub SetPrivate(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(target, value)
     End Sub
 
     Public Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object

@@ -993,6 +993,7 @@ Module mIslamicPrayerClockDisplay
                     .Controls("lblS" & i & "Title").Text = p.Title
                     .Controls("lblS" & i & "Title").Font = FontType(p.Font, p.Style, p.Size)
                     .Controls("lblS" & i & "Title").ForeColor = p.Ink
+                    .Controls("lblS" & i & "Time").Visible = p.Show
                     .Controls("lblS" & i & "Time").Font = FontType(p.Time_Font, p.Time_Style, p.Time_Size)
                     .Controls("lblS" & i & "Time").ForeColor = p.Time_Ink
                     .Controls("lblS" & i & "AmPm").Font = FontType(p.AmPm_Font, p.AmPm_Style, p.AmPm_Size)
@@ -1012,6 +1013,9 @@ Module mIslamicPrayerClockDisplay
 
         gAppConfig.APP_Today = -1
         TimeChanged()
+        ' Applying the settings changes no time: nothing flashes.
+        gAppConfig.APP_TimeUpd = ""
+        frmInterface.tmrFlash.Enabled = False
     End Sub
 
     Private Sub ApplyHand(ByVal oHand As AnalogClock.Hand, ByVal bShow As Boolean, ByVal clrInk As Color, ByVal sStyle As String, ByVal sSize As String, ByVal sWidth As String)
