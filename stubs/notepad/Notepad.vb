@@ -12,6 +12,7 @@ Module Notepad
             box.Text = IO.File.ReadAllText(args(0))
         End If
         frm.Controls.Add(box)
+        AddHandler frm.Shown, Sub() box.Select(0, 0)
         Application.Run(frm)
     End Sub
 End Module
