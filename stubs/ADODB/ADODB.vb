@@ -2,7 +2,6 @@
 ' members the two programs call, doing the work on an SQLite file through Mono.Data.Sqlite.
 ' The programs' SQL stays in Jet's dialect; Translate turns into SQLite only what SQLite reads
 ' differently (#MM/dd/yyyy# dates, Now(), SELECT TOP n, table-qualified names after SET).
-Imports System.Data
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 

@@ -1,9 +1,7 @@
 ' Stand-in for the third-party AnalogClock.Clock control, which no registry serves: a small
 ' analogue clock that ticks each second and paints with GDI+ the face or its picture, the 60
 ' small markers, the symbols round the dial, the three hands and the centre dot.
-Imports System.Drawing
 Imports System.Drawing.Drawing2D
-Imports System.Windows.Forms
 
 Public Enum HandStyle
     Regular

@@ -1,6 +1,4 @@
 ' Stand-in for Windows Notepad, which isn't here: "notepad.exe file" shows that file in a window.
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Module Notepad
     Sub Main(ByVal args() As String)
