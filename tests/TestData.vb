@@ -72,6 +72,15 @@ Public Class MessageBoxAnswerer
     Private WithEvents mTimer As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
     Public ReadOnly Captions As New List(Of String)
 
+    ''' <summary>The message loop would also tick the timers that earlier tests left on in GarraLor's window: stop them.</summary>
+    Public Sub New()
+        With GarraLor.My.MyProject.Forms.frmInterface
+            For Each oTimer As Windows.Forms.Timer In {.tmrFlash, .tmrMsg, .tmrShowMsg, .tmrSpecific, .tmrPryrNtice, .tmrCntDwn}
+                oTimer.Enabled = False
+            Next
+        End With
+    End Sub
+
     Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
         For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
             If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
