@@ -933,13 +933,9 @@ Module mIslamicPrayerClockDisplay
             If Val(sTemp(0)) > 0 And Val(sTemp(1)) > 0 Then .Size = New Size(Val(sTemp(0)), Val(sTemp(1)))
 
             'Date lines
-            .lblDate.Font = FontType(gAppConfig.DT_Font, gAppConfig.DT_Style, gAppConfig.DT_Size)
-            .lblDate.ForeColor = gAppConfig.DT_Ink
-            .lblDate.BackColor = gAppConfig.DT_Paper
+            Dress(.lblDate, FontType(gAppConfig.DT_Font, gAppConfig.DT_Style, gAppConfig.DT_Size), gAppConfig.DT_Ink, gAppConfig.DT_Paper)
             .lblDate2.Visible = gAppConfig.DT2_Show
-            .lblDate2.Font = FontType(gAppConfig.DT2_Font, gAppConfig.DT2_Style, gAppConfig.DT2_Size)
-            .lblDate2.ForeColor = gAppConfig.DT2_Ink
-            .lblDate2.BackColor = gAppConfig.DT2_Paper
+            Dress(.lblDate2, FontType(gAppConfig.DT2_Font, gAppConfig.DT2_Style, gAppConfig.DT2_Size), gAppConfig.DT2_Ink, gAppConfig.DT2_Paper)
 
             'Clock
             .clkTime.BackColor = gAppConfig.CLK_Paper
@@ -971,16 +967,12 @@ Module mIslamicPrayerClockDisplay
             .pnlTimeBar.Visible = gAppConfig.TB_Show
             .lblPrayerTime.Visible = gAppConfig.PT_Show
             .lblPTAmPm.Visible = gAppConfig.PT_Show And gAppConfig.PT_AmPm
-            .lblPrayerTime.Font = FontType(gAppConfig.PT_Font, gAppConfig.PT_Style, V_FontSize("0" & gAppConfig.PT_Size))
-            .lblPTAmPm.Font = .lblPrayerTime.Font
-            .lblPrayerTime.ForeColor = gAppConfig.PT_Ink : .lblPTAmPm.ForeColor = gAppConfig.PT_Ink
-            .lblPrayerTime.BackColor = gAppConfig.PT_Paper : .lblPTAmPm.BackColor = gAppConfig.PT_Paper
+            Dress(.lblPrayerTime, FontType(gAppConfig.PT_Font, gAppConfig.PT_Style, V_FontSize("0" & gAppConfig.PT_Size)), gAppConfig.PT_Ink, gAppConfig.PT_Paper)
+            Dress(.lblPTAmPm, .lblPrayerTime.Font, gAppConfig.PT_Ink, gAppConfig.PT_Paper)
             .lblDigitalClock.Visible = gAppConfig.DCL_Show
             .lblDCAmPm.Visible = gAppConfig.DCL_Show And gAppConfig.DCL_AmPm
-            .lblDigitalClock.Font = FontType(gAppConfig.DCL_Font, gAppConfig.DCL_Style, V_FontSize("0" & gAppConfig.DCL_Size))
-            .lblDCAmPm.Font = .lblDigitalClock.Font
-            .lblDigitalClock.ForeColor = gAppConfig.DCL_Ink : .lblDCAmPm.ForeColor = gAppConfig.DCL_Ink
-            .lblDigitalClock.BackColor = gAppConfig.DCL_Paper : .lblDCAmPm.BackColor = gAppConfig.DCL_Paper
+            Dress(.lblDigitalClock, FontType(gAppConfig.DCL_Font, gAppConfig.DCL_Style, V_FontSize("0" & gAppConfig.DCL_Size)), gAppConfig.DCL_Ink, gAppConfig.DCL_Paper)
+            Dress(.lblDCAmPm, .lblDigitalClock.Font, gAppConfig.DCL_Ink, gAppConfig.DCL_Paper)
             sTemp = Split(gAppConfig.DCL_Location & ",,", ",")
             .lblDigitalClock.Location = New Point(Val(sTemp(0)), Val(sTemp(1)))
 
@@ -1018,6 +1010,12 @@ Module mIslamicPrayerClockDisplay
         frmInterface.tmrFlash.Enabled = False
     End Sub
 
+    Private Sub Dress(ByVal oLabel As Control, ByVal oFont As Font, ByVal clrInk As Color, ByVal clrPaper As Color)
+        oLabel.Font = oFont
+        oLabel.ForeColor = clrInk
+        oLabel.BackColor = clrPaper
+    End Sub
+
     Private Sub ApplyHand(ByVal oHand As AnalogClock.Hand, ByVal bShow As Boolean, ByVal clrInk As Color, ByVal sStyle As String, ByVal sSize As String, ByVal sWidth As String)
         oHand.Visible = bShow
         oHand.Color = clrInk
@@ -1026,9 +1024,11 @@ Module mIslamicPrayerClockDisplay
         If Val(sWidth) > 0 Then oHand.Width = Val(sWidth)
     End Sub
 
-    ''' <summary>Moves CLK_Date, CLK_Hour and CLK_Minute on by iMinutes, carrying as tmrClock_Tick does.</summary>
+    ''' <summary>Moves CLK_Date, CLK_Hour and CLK_Minute on by iMinutes, as test mode's clock does.</summary>
     Public Sub AdvanceClock(ByVal iMinutes As Integer)
         gAppConfig.CLK_Minute += iMinutes
+        ' Minutes above 59 carry into one hour only. For example, minute 50 with speed 15 gives
+        ' 65, which becomes 5 with the hour plus 1.
         If gAppConfig.CLK_Minute > 59 Then
             gAppConfig.CLK_Minute = gAppConfig.CLK_Minute Mod 60
             gAppConfig.CLK_Hour += 1
@@ -1093,7 +1093,7 @@ Module mIslamicPrayerClockDisplay
     End Sub
 
     ''' <summary>"hh:mm" with any one-character separator as minutes of the day.</summary>
-    Private Function TimeMinutes(ByVal sTime As String) As Integer
+    Public Function TimeMinutes(ByVal sTime As String) As Integer
         sTime = sTime & "     "
         Return Val(sTime.Substring(0, 2)) * 60 + Val(sTime.Substring(3, 2))
     End Function
