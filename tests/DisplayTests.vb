@@ -73,4 +73,55 @@ Public Class DisplayTests
         Assert.Equal(Color.Yellow, frm.lblS3Time.ForeColor)
         Assert.False(frm.lblS3AmPm.Visible)
     End Sub
+    <Fact>
+    Public Sub TheIslamicDateIsTheTimesRowOfTheOffsetDay_Else1400()
+        Dim frm As frmInterface = Display(12, 0, "General|Islamic-Date-Offset|1")
+        Assert.Equal("15 Jumaada Thani 1448", frm.lblDate2.Text)
+        Display(12, 0, "General|Islamic-Date-Offset|6")
+        Assert.Equal("1 Muharram 1400", frm.lblDate2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheShownWindow_TimeBarWithFullScreenMessagesOnly_AndThePopUpMenu()
+        GarraLor.My.MyProject.Forms.frmInterface = Nothing
+        Dim frm As frmInterface = NewDisplay("Prayer Time|AmPm|Yes", "Digital Clock|AmPm|Yes")
+        gsDBCString = goDBConnection.ConnectionString
+        frm.Show()
+        Assert.False(frm.pnlTimeBar.Visible)
+        gMessageList = {New tMessage With {.Active = True, .IsDefault = True, .Message = "Welcome"},
+                        New tMessage With {.Active = True, .Message = "Notice", .Display = "F", .DisplayFor = 1}}
+        DefaultMessage()
+        Assert.True(frm.pnlMessage.Visible)
+        DisplayMessage(1)
+        Assert.True(frm.pnlTimeBar.Visible)
+        Assert.False(frm.pnlMessage.Visible)
+        CallPrivate(frm, "clkTime_TimeChanged", Nothing, EventArgs.Empty)
+        Assert.Equal(IIf(frm.clkTime.Value.Hour < 12, "am", "pm"), frm.lblDCAmPm.Text)
+        Assert.Equal(frm.lblPTAmPm.PreferredWidth, frm.lblPTAmPm.Width)
+        CallPrivate(frm, "tmrShowMsg_Tick", Nothing, EventArgs.Empty)
+        Assert.False(frm.pnlTimeBar.Visible)
+
+        CallPrivate(frm, "clkTime_MouseUp", frm.clkTime, New MouseEventArgs(MouseButtons.Right, 1, 20, 30, 0))
+        Assert.Equal(frm.clkTime.PointToScreen(New Point(20, 30)), frm.cmsPopUp.Bounds.Location)
+
+        ' Edit INI hands the config.ini beside the program to the notepad.exe that PATH finds: here, one that notes its argument.
+        Dim sIni As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmInterface).Assembly.Location), "config.ini")
+        IO.File.Copy(gsINIFile, sIni, True)
+        Dim sBin As String = NewFolder()
+        IO.File.WriteAllText(IO.Path.Combine(sBin, "notepad.exe"), "#!/bin/sh" & vbLf & "printf %s ""$1"" > """ & sBin & "/opened""" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(sBin, "notepad.exe")).WaitForExit()
+        Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", sBin & ":" & sPath)
+        frm.mnuPopUpEditINI.PerformClick()
+        frm.cmsPopUp.Close()
+        Environment.SetEnvironmentVariable("PATH", sPath)
+        Assert.True(GetPrivate(frm, "mbConfigRunning"))
+        Dim sOpened As String = IO.Path.Combine(sBin, "opened")
+        For k As Integer = 1 To 50
+            If IO.File.Exists(sOpened) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(sIni, IO.File.ReadAllText(sOpened).Replace("\", "/"))
+        frm.Close()
+    End Sub
 End Class

@@ -84,6 +84,12 @@ Public Class MessageTests
         Assert.True(frm.tmrCntDwn.Enabled)
         Assert.Equal(Color.Red, frm.lblS1Time.ForeColor)
         Assert.InRange(CInt(frm.lblS1Time.Text), 60, 180)
+        ' A minute's schedule rewrites the panel's time; the count-down keeps it.
+        gAppConfig.APP_TestMode = True
+        CallPrivate(frm, "clkTime_TimeChanged", Nothing, EventArgs.Empty)
+        gAppConfig.APP_TestMode = False
+        Assert.Equal(Color.Red, frm.lblS1Time.ForeColor)
+        Assert.InRange(CInt(frm.lblS1Time.Text), 60, 180)
 
         ' At the prayer's time the last tick restores the panel, and no new count-down starts.
         frm.clkTime.UtcOffset = CDate(sPrayer).AddSeconds(1) - Now

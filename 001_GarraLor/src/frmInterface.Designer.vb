@@ -70,6 +70,7 @@ Partial Public Class frmInterface
         Me.cmsPopUp = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuPopUpConfig = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPopUpReload = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPopUpEditINI = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPopUpSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuPopUpActivate = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPopUpSep2 = New System.Windows.Forms.ToolStripSeparator()
@@ -319,19 +320,20 @@ Partial Public Class frmInterface
         Me.pnlTimeBar.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlTimeBar.Height = 50
         Me.pnlTimeBar.Name = "pnlTimeBar"
+        Me.pnlTimeBar.Visible = False
         Me.lblDigitalClock.AutoSize = True
         Me.lblDigitalClock.Name = "lblDigitalClock"
+        Me.lblDCAmPm.AutoSize = True
         Me.lblDCAmPm.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblDCAmPm.Name = "lblDCAmPm"
         Me.lblDCAmPm.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lblDCAmPm.Width = 50
         Me.lblPrayerTime.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lblPrayerTime.Name = "lblPrayerTime"
         Me.lblPrayerTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblPTAmPm.AutoSize = True
         Me.lblPTAmPm.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblPTAmPm.Name = "lblPTAmPm"
         Me.lblPTAmPm.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lblPTAmPm.Width = 50
         '
         'pnlMessage
         '
@@ -370,12 +372,14 @@ Partial Public Class frmInterface
         '
         'cmsPopUp
         '
-        Me.cmsPopUp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPopUpConfig, Me.mnuPopUpReload, Me.mnuPopUpSep1, Me.mnuPopUpActivate, Me.mnuPopUpSep2, Me.mnuHelp, Me.mnuAbout, Me.ToolStripSeparator1, Me.mnuExit, Me.mnuMaximise, Me.munMinimise, Me.ToolStripSeparator2, Me.mnuResizable})
+        Me.cmsPopUp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPopUpConfig, Me.mnuPopUpReload, Me.mnuPopUpEditINI, Me.mnuPopUpSep1, Me.mnuPopUpActivate, Me.mnuPopUpSep2, Me.mnuHelp, Me.mnuAbout, Me.ToolStripSeparator1, Me.mnuExit, Me.mnuMaximise, Me.munMinimise, Me.ToolStripSeparator2, Me.mnuResizable})
         Me.cmsPopUp.Name = "cmsPopUp"
         Me.mnuPopUpConfig.Name = "mnuPopUpConfig"
         Me.mnuPopUpConfig.Text = "Config"
         Me.mnuPopUpReload.Name = "mnuPopUpReload"
         Me.mnuPopUpReload.Text = "Reload"
+        Me.mnuPopUpEditINI.Name = "mnuPopUpEditINI"
+        Me.mnuPopUpEditINI.Text = "Edit INI"
         Me.mnuPopUpSep1.Name = "mnuPopUpSep1"
         Me.mnuPopUpActivate.Name = "mnuPopUpActivate"
         Me.mnuPopUpActivate.Text = "Activate"

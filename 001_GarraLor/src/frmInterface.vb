@@ -78,6 +78,7 @@ Partial Public Class frmInterface
     Friend WithEvents cmsPopUp As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuPopUpConfig As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPopUpReload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopUpEditINI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents pnlDates As System.Windows.Forms.Panel
     Friend WithEvents lblJulian As System.Windows.Forms.Label
     Friend WithEvents lblDate2 As System.Windows.Forms.Label

@@ -964,7 +964,6 @@ Module mIslamicPrayerClockDisplay
 
             'Time bar, prayer time and digital clock
             .pnlTimeBar.BackColor = gAppConfig.TB_Paper
-            .pnlTimeBar.Visible = gAppConfig.TB_Show
             .lblPrayerTime.Visible = gAppConfig.PT_Show
             .lblPTAmPm.Visible = gAppConfig.PT_Show And gAppConfig.PT_AmPm
             Dress(.lblPrayerTime, FontType(gAppConfig.PT_Font, gAppConfig.PT_Style, V_FontSize("0" & gAppConfig.PT_Size)), gAppConfig.PT_Ink, gAppConfig.PT_Paper)
@@ -1106,14 +1105,29 @@ Module mIslamicPrayerClockDisplay
         Return Format(iHour, "00") & gAppConfig.GEN_Time_Separator & Format(iMins Mod 60, "00")
     End Function
 
-    ''' <summary>The date line of type J (Gregorian, in sFormat) or I (Islamic); blank for any other.</summary>
+    ''' <summary>
+    ''' The date line of type J (Gregorian, in sFormat) or I (Islamic); blank for any other. The
+    ''' Islamic date is the Times row's of the day GEN_Islam_Dt_OffSet days on, else 1/1/1400.
+    ''' </summary>
     Private Function DateLine(ByVal sType As String, ByVal sFormat As String) As String
         Select Case sType
             Case "J"
                 Return Format(gAppConfig.CLK_Date, IIf(sFormat = "", "Long Date", sFormat))
             Case "I"
-                Return (gAppConfig.APP_IslamicDay + gAppConfig.GEN_Islam_Dt_OffSet) & " " & _
-                    gAppConfig.GEN_IslamicMonths(gAppConfig.APP_IslamicMth) & " " & gAppConfig.APP_IslamicYr
+                Dim iDay As Integer = gAppConfig.APP_IslamicDay, iMth As Integer = gAppConfig.APP_IslamicMth
+                Dim oYr As Object = gAppConfig.APP_IslamicYr
+                If gAppConfig.GEN_Islam_Dt_OffSet <> 0 Then
+                    Dim cmd As New Command
+                    cmd.ActiveConnection = goDBConnection
+                    cmd.CommandText = "SELECT Day, Mth, Yr FROM Times WHERE Date = ?"
+                    cmd.Parameters.Append(cmd.CreateParameter("pDate", DataTypeEnum.adDate, ParameterDirectionEnum.adParamInput, , _
+                        gAppConfig.CLK_Date.AddDays(gAppConfig.GEN_Islam_Dt_OffSet)))
+                    Dim rs As Recordset = cmd.Execute()
+                    iDay = 1 : iMth = 1 : oYr = 1400
+                    If Not rs.EOF Then iDay = rs.Fields("Day").Value : iMth = rs.Fields("Mth").Value : oYr = rs.Fields("Yr").Value
+                    rs.Close()
+                End If
+                Return iDay & " " & gAppConfig.GEN_IslamicMonths(iMth) & " " & oYr
         End Select
         Return ""
     End Function
@@ -1216,6 +1230,7 @@ Module mIslamicPrayerClockDisplay
         frmInterface.pnlFullScreen.Visible = True
         frmInterface.pnlFullScreen.BringToFront()
         frmInterface.pnlTimeBar.Visible = gAppConfig.TB_Show
+        frmInterface.pnlMessage.Visible = False
     End Sub
 
     ''' <summary>A text message in the message panel, scrolling at its Speed when Scroll is Y.</summary>

@@ -123,11 +123,16 @@ Public Class Recordset
     Public Sub Open(ByVal source As String, ByVal activeConnection As Connection, Optional ByVal cursor As CursorTypeEnum = 0, Optional ByVal lock As LockTypeEnum = 0, Optional ByVal options As Integer = -1)
         If cursor <> 0 Then CursorType = cursor
         If lock <> 0 Then LockType = lock
+        Query(source, activeConnection, Nothing)
+    End Sub
+
+    ''' <summary>The rows of a SELECT, its ? parameters bound in order to values.</summary>
+    Friend Sub Query(ByVal source As String, ByVal activeConnection As Connection, ByVal values As IEnumerable(Of Object))
         mConnection = activeConnection
         mTable = Regex.Match(source, "\sFROM\s+\[?(\w+)", RegexOptions.IgnoreCase).Groups(1).Value
         Names.Clear() : Rows.Clear() : Changed.Clear()
         Position = 0 : mAdding = False
-        Using reader As SqliteDataReader = mConnection.NewCommand(source, Nothing).ExecuteReader()
+        Using reader As SqliteDataReader = mConnection.NewCommand(source, values).ExecuteReader()
             For i As Integer = 0 To reader.FieldCount - 1
                 Names.Add(reader.GetName(i))
             Next
@@ -233,7 +238,14 @@ Public Class Command
         Return New Parameter With {.Value = value}
     End Function
 
-    Public Sub Execute()
+    ''' <summary>A Recordset for a SELECT; anything else runs and gives Nothing.</summary>
+    Public Function Execute() As Recordset
+        If CommandText.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then
+            Dim rs As New Recordset
+            rs.Query(CommandText, ActiveConnection, Parameters.Items)
+            Return rs
+        End If
         ActiveConnection.NewCommand(CommandText, Parameters.Items).ExecuteNonQuery()
-    End Sub
+        Return Nothing
+    End Function
 End Class
