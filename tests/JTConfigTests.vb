@@ -11,7 +11,20 @@ Public Class JTConfigTests
             Assert.Equal("Central Mosque", frm.txtORGName.Text)
             frm.txtORGName.Text = "Masjid Al-Noor"
             frm.nudDCSize.Value = 30
+            Assert.Equal(5D, frm.nudGENNextTimeDelay.Value)
+            Assert.Equal(30D, frm.nudGENFlashTime.Value)
+            frm.nudGENNextTimeDelay.Value = 7
+            frm.nudGENFlashTime.Value = 45
             frm.cmdSave.PerformClick()
+            Assert.Equal("7", mLibrary.RdINI("General", "Show-Next-Time", gsIniFile))
+            Assert.Equal("45,500", mLibrary.RdINI("General", "Flash", gsIniFile))
+            ' The General group's own Refresh and Save.
+            frm.nudGENFlashTime.Value = 10
+            frm.btnGENRefresh.PerformClick()
+            Assert.Equal(45D, frm.nudGENFlashTime.Value)
+            frm.nudGENFlashTime.Value = 20
+            frm.btnGENSave.PerformClick()
+            Assert.Equal("20,500", mLibrary.RdINI("General", "Flash", gsIniFile))
             frm.txtORGTitle.Text = "Not saved"
             frm.cmdClose.PerformClick()
         End Using
@@ -28,6 +41,9 @@ Public Class JTConfigTests
             Assert.Equal("Fajr", frm.txtS1Title.Text)
             Assert.Equal("Isha", frm.txtS6Title.Text)
             Assert.Equal(36D, frm.nudS3TmSize.Value)
+            For Each sList As String In {"Paper", "Ink", "TmInk", "Font", "TmFont", "AmPmFont", "NdFont"}
+                Assert.NotEmpty(CType(frm.Controls.Find("cboS6" & sList, True)(0), ComboBox).Items)
+            Next
             frm.chkEnableND.Checked = False
             frm.chkEnableND.Checked = True
             For i As Integer = 1 To 6
@@ -45,6 +61,22 @@ Public Class JTConfigTests
             frm.cmdMsgAdd.PerformClick()
             Assert.Equal(1, frm.lvwMessages.Items.Count)
             Assert.Equal("New Message", frm.lvwMessages.Items(0).Text)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Messages_TheTypeSwitchesBack()
+        Dim conn As ADODB.Connection = NewJTConfigFiles()
+        conn.Execute("INSERT INTO Messages ( Active, Title, Deft, EndNever, Days, MsgTy ) VALUES ( 'Y', 'First', 'N', 'N', '0', 'MESSAGE' )")
+        Using frm As New frmMessages
+            frm.Show()
+            For Each sType As String In {"Image", "Message"}
+                frm.cboMsgType.SelectedIndex = frm.cboMsgType.FindStringExact(sType)
+            Next
+            Assert.True(frm.pnlMsgParams.Visible)
+            Assert.False(frm.pnlImgParams.Visible)
+            Assert.Equal("MESSAGE", conn.Execute("SELECT MsgTy FROM Messages").Fields("MsgTy").Value)
             frm.Close()
         End Using
     End Sub
@@ -85,13 +117,18 @@ Public Class JTConfigTests
             Dim lines() As String = frm.rtTimes.Text.Split({vbCrLf, vbLf}, StringSplitOptions.None)
             Dim i As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("Tue 15/12/2026"))
             Dim j As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("Wed 16/12/2026"))
+            Dim k As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("Thu 17/12/2026"))
             ' Columns: 15 characters of day and date, then each time under its title (Sunrise is 8 wide).
             lines(i) = lines(i).Substring(0, 15) & "05:30 07:45   " & lines(i).Substring(29)
             lines(j) = "Wed 32/12/2026" & lines(j).Substring(14)
+            lines(k) = lines(k).Substring(0, 15) & "25:70" & lines(k).Substring(20)
             frm.rtTimes.Text = String.Join(vbCrLf, lines)
             frm.btnSave.PerformClick()
             Assert.Contains("32/12/2026 00:00 00:00   00:00 00:00 00:00   00:00 Bad Date", frm.rtTimes.Text)
             Assert.Contains("WARNING: 1 Error encountered.", frm.rtTimes.Text)
+            ' An hour above 23 or a minute above 59 is shown again as 0.
+            frm.btnLoad.PerformClick()
+            Assert.Contains("Thu 17/12/2026 00:00 00:00", frm.rtTimes.Text)
             frm.Close()
         End Using
         Dim rs As ADODB.Recordset = conn.Execute("SELECT * FROM Times WHERE Date = #12/15/2026#")

@@ -30,6 +30,8 @@ Partial Public Class frmGeneral
         Me.txtGENPMIndicator.Text = RdINI("General", "Pm", gsIniFile)
         Me.cboGENTimeFormat.Text = RdINI("General", "Time-Format", gsIniFile)
         Me.txtGENTimeSeparater.Text = RdINI("General", "Time-Separator", gsIniFile)
+        Me.nudGENNextTimeDelay.Value = Val(RdINI("General", "Show-Next-Time", gsIniFile))
+        Me.nudGENFlashTime.Value = Val(RdINI("General", "Flash", gsIniFile))
         Me.chkShowDefMsg.Checked = INI_Yes("General", "Show-Default-Message", gsIniFile)
 
     End Sub
@@ -95,6 +97,10 @@ Partial Public Class frmGeneral
         WrINI("General", "Pm", Me.txtGENPMIndicator.Text, gsIniFile)
         WrINI("General", "Time-Format", Me.cboGENTimeFormat.Text, gsIniFile)
         WrINI("General", "Time-Separator", Me.txtGENTimeSeparater.Text, gsIniFile)
+        WrINI("General", "Show-Next-Time", Me.nudGENNextTimeDelay.Value, gsIniFile)
+        ' The seconds replace the number before the comma of "seconds,speed"; the speed stays.
+        sTemp = RdINI("General", "Flash", gsIniFile)
+        WrINI("General", "Flash", Me.nudGENFlashTime.Value & Mid(sTemp, InStr(sTemp & ",", ",")), gsIniFile)
         ' Stored as the word Yes or No, which is the value passed to INI_Yes on refresh.
         WrINI("General", "Show-Default-Message", CStr(IIf(Me.chkShowDefMsg.Checked, "Yes", "No")), gsIniFile)
 

@@ -220,6 +220,9 @@ Partial Public Class frmGeneral
         txtGENPMIndicator.Text = RdINI("General", "Pm", gsIniFile)
         cboGENTimeFormat.Text = RdINI("General", "Time-Format", gsIniFile)
         txtGENTimeSeparater.Text = RdINI("General", "Time-Separator", gsIniFile)
+        nudGENNextTimeDelay.Value = Val(RdINI("General", "Show-Next-Time", gsIniFile))
+        ' Flash is "seconds,speed": Val reads the seconds before the comma.
+        nudGENFlashTime.Value = Val(RdINI("General", "Flash", gsIniFile))
         ' These two flags are read through INI_Yes rather than the "YES" comparison used elsewhere
         ' in this form.
         chkShowDefMsg.Checked = INI_Yes("General", "Show-Default-Message", gsIniFile)

@@ -21,6 +21,10 @@ Partial Public Class frmGeneral
         WrINI("General", "Pm", txtGENPMIndicator.Text, gsIniFile)
         WrINI("General", "Time-Format", cboGENTimeFormat.Text, gsIniFile)
         WrINI("General", "Time-Separator", txtGENTimeSeparater.Text, gsIniFile)
+        WrINI("General", "Show-Next-Time", nudGENNextTimeDelay.Value, gsIniFile)
+        ' The seconds replace the number before the comma of "seconds,speed"; the speed stays.
+        sTmp = RdINI("General", "Flash", gsIniFile)
+        WrINI("General", "Flash", nudGENFlashTime.Value & Mid(sTmp, InStr(sTmp & ",", ",")), gsIniFile)
         ' Check boxes are stored as the text Yes or No.
         WrINI("General", "Show-Default-Message", IIf(chkShowDefMsg.Checked = True, "Yes", "No"), gsIniFile)
         WrINI("General", "Show-Window-Title", IIf(chkShowWdwTitle.Checked = True, "Yes", "No"), gsIniFile)

@@ -463,6 +463,7 @@ Partial Public Class frmMessages
 
             ' MsgTy is stored upper-cased.
             UpdateMessage("MsgTy", sNewMsgTy, Val(txtMsgID.Text), "S")
+            msOldMsgTy = cboMsgType.Text
         End If
 
     End Sub

@@ -30,6 +30,10 @@ Partial Public Class frmSections
         ColorsToComboBox(cboS5Ink)
         ColorsToComboBox(cboS5TmInk)
 
+        ColorsToComboBox(cboS6Paper)
+        ColorsToComboBox(cboS6Ink)
+        ColorsToComboBox(cboS6TmInk)
+
         FontsToComboBox(cboS1Font)
         FontsToComboBox(cboS1TmFont)
         FontsToComboBox(cboS1AmPmFont)
@@ -54,6 +58,11 @@ Partial Public Class frmSections
         FontsToComboBox(cboS5TmFont)
         FontsToComboBox(cboS5AmPmFont)
         FontsToComboBox(cboS5NdFont)
+
+        FontsToComboBox(cboS6Font)
+        FontsToComboBox(cboS6TmFont)
+        FontsToComboBox(cboS6AmPmFont)
+        FontsToComboBox(cboS6NdFont)
 
         ' The image lists are filled before the saved values are assigned below, so the stored
         ' file name can match an entry already in the list.

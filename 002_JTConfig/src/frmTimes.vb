@@ -229,7 +229,7 @@ Looper:
         If (iHr < 0 Or iHr > 23) Then iHr = 0
         If (iMn < 0 Or iMn > 59) Then iMn = 0
 
-        sHr = Format(Val(sHr), "0#") : sMn = Format(Val(sMn), "0#")
+        sHr = Format(iHr, "0#") : sMn = Format(iMn, "0#")
         sTime = sHr & sSep & sMn
     End Function
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
