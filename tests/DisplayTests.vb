@@ -75,9 +75,14 @@ Public Class DisplayTests
     End Sub
     <Fact>
     Public Sub TheIslamicDateIsTheTimesRowOfTheOffsetDay_Else1400()
-        Dim frm As frmInterface = Display(12, 0, "General|Islamic-Date-Offset|1")
+        Dim frm As frmInterface = NewDisplay("General|Islamic-Date-Offset|1")
+        AddTimes(goDBConnection, Date.Today, 14, "05:30", "07:10", "12:15", "14:00", "16:20", "18:00")
+        AddTimes(goDBConnection, Date.Today.AddDays(1), 15, "05:31", "07:11", "12:16", "14:01", "16:21", "18:01")
+        ' Reload reads the settings again, and the clock's date then carries the time of day.
+        CallPrivate(frm, "mnuPopUpReload_Click", Nothing, EventArgs.Empty)
         Assert.Equal("15 Jumaada Thani 1448", frm.lblDate2.Text)
-        Display(12, 0, "General|Islamic-Date-Offset|6")
+        mLibrary.WrINI("General", "Islamic-Date-Offset", 6, gsINIFile)
+        CallPrivate(frm, "mnuPopUpReload_Click", Nothing, EventArgs.Empty)
         Assert.Equal("1 Muharram 1400", frm.lblDate2.Text)
     End Sub
 

@@ -1121,7 +1121,7 @@ Module mIslamicPrayerClockDisplay
                     cmd.ActiveConnection = goDBConnection
                     cmd.CommandText = "SELECT Day, Mth, Yr FROM Times WHERE Date = ?"
                     cmd.Parameters.Append(cmd.CreateParameter("pDate", DataTypeEnum.adDate, ParameterDirectionEnum.adParamInput, , _
-                        gAppConfig.CLK_Date.AddDays(gAppConfig.GEN_Islam_Dt_OffSet)))
+                        gAppConfig.CLK_Date.Date.AddDays(gAppConfig.GEN_Islam_Dt_OffSet)))
                     Dim rs As Recordset = cmd.Execute()
                     iDay = 1 : iMth = 1 : oYr = 1400
                     If Not rs.EOF Then iDay = rs.Fields("Day").Value : iMth = rs.Fields("Mth").Value : oYr = rs.Fields("Yr").Value
