@@ -45,14 +45,18 @@ Public Class Connection
         Db = Nothing
     End Sub
 
-    ''' <summary>A Recordset for a SELECT; anything else runs and gives Nothing.</summary>
     Public Function Execute(ByVal sql As String) As Recordset
+        Return Run(sql, Nothing)
+    End Function
+
+    ''' <summary>A Recordset for a SELECT; anything else runs and gives Nothing. ? parameters bind in order to values.</summary>
+    Friend Function Run(ByVal sql As String, ByVal values As IEnumerable(Of Object)) As Recordset
         If sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then
             Dim rs As New Recordset
-            rs.Open(sql, Me)
+            rs.Query(sql, Me, values)
             Return rs
         End If
-        NewCommand(sql, Nothing).ExecuteNonQuery()
+        NewCommand(sql, values).ExecuteNonQuery()
         Return Nothing
     End Function
 
@@ -126,7 +130,6 @@ Public Class Recordset
         Query(source, activeConnection, Nothing)
     End Sub
 
-    ''' <summary>The rows of a SELECT, its ? parameters bound in order to values.</summary>
     Friend Sub Query(ByVal source As String, ByVal activeConnection As Connection, ByVal values As IEnumerable(Of Object))
         mConnection = activeConnection
         mTable = Regex.Match(source, "\sFROM\s+\[?(\w+)", RegexOptions.IgnoreCase).Groups(1).Value
@@ -238,14 +241,7 @@ Public Class Command
         Return New Parameter With {.Value = value}
     End Function
 
-    ''' <summary>A Recordset for a SELECT; anything else runs and gives Nothing.</summary>
     Public Function Execute() As Recordset
-        If CommandText.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then
-            Dim rs As New Recordset
-            rs.Query(CommandText, ActiveConnection, Parameters.Items)
-            Return rs
-        End If
-        ActiveConnection.NewCommand(CommandText, Parameters.Items).ExecuteNonQuery()
-        Return Nothing
+        Return ActiveConnection.Run(CommandText, Parameters.Items)
     End Function
 End Class
