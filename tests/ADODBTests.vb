@@ -31,6 +31,15 @@ Public Class ADODBTests
     End Sub
 
     <Fact>
+    Public Sub ATimeOfDayParameter_IsStoredOnDayZero_AsJetStoresIt()
+        JT_Config.mDALVAZAConfig.goDBConnection = NewDatabase()
+        JT_Config.mDALVAZAConfig.goDBConnection.Execute("INSERT INTO Messages ( Title ) VALUES ( 'First' )")
+        CallPrivate(New JT_Config.frmMessages, "UpdateMessage", "StartTime", "23:59", 1L, "D")
+        Dim rs As ADODB.Recordset = JT_Config.mDALVAZAConfig.goDBConnection.Execute("SELECT StartTime FROM Messages")
+        Assert.Equal(New Date(1899, 12, 30, 23, 59, 0), rs.Fields("StartTime").Value)
+    End Sub
+
+    <Fact>
     Public Sub NewCalendar_TakesTheLastDayThroughSelectTop()
         goDBConnection = NewDatabase()
         AddTimes(goDBConnection, New Date(2020, 3, 1), 5, "05:30", "07:10", "12:15", "14:00", "16:20", "18:00")

@@ -65,6 +65,8 @@ Public Class Connection
         cmd.CommandText = Translate(sql)
         If values IsNot Nothing Then
             For Each v As Object In values
+                ' A time of day alone (day 1 of year 1 here) goes in on Jet's day zero, 30/12/1899, as OLE dates do.
+                If TypeOf v Is Date AndAlso v < New Date(1, 1, 2) Then v = Date.FromOADate(CDate(v).ToOADate())
                 cmd.Parameters.Add(New SqliteParameter With {.Value = v})
             Next
         End If
