@@ -102,6 +102,8 @@ Public Class DisplayTests
         Assert.False(frm.pnlMessage.Visible)
         CallPrivate(frm, "clkTime_TimeChanged", Nothing, EventArgs.Empty)
         Assert.Equal(IIf(frm.clkTime.Value.Hour < 12, "am", "pm"), frm.lblDCAmPm.Text)
+        Assert.Equal(New Point(frm.lblDigitalClock.Right, frm.lblDigitalClock.Top), frm.lblDCAmPm.Location)
+        Assert.Same(frm.lblDCAmPm, frm.pnlTimeBar.GetChildAtPoint(frm.lblDCAmPm.Location + New Size(1, 1)))
         Assert.Equal(frm.lblPTAmPm.PreferredWidth, frm.lblPTAmPm.Width)
         CallPrivate(frm, "tmrShowMsg_Tick", Nothing, EventArgs.Empty)
         Assert.False(frm.pnlTimeBar.Visible)

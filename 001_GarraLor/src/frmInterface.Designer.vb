@@ -314,9 +314,9 @@ Partial Public Class frmInterface
         'pnlTimeBar
         '
         Me.pnlTimeBar.Controls.Add(Me.lblDigitalClock)
+        Me.pnlTimeBar.Controls.Add(Me.lblDCAmPm)
         Me.pnlTimeBar.Controls.Add(Me.lblPrayerTime)
         Me.pnlTimeBar.Controls.Add(Me.lblPTAmPm)
-        Me.pnlTimeBar.Controls.Add(Me.lblDCAmPm)
         Me.pnlTimeBar.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlTimeBar.Height = 50
         Me.pnlTimeBar.Name = "pnlTimeBar"
@@ -324,7 +324,6 @@ Partial Public Class frmInterface
         Me.lblDigitalClock.AutoSize = True
         Me.lblDigitalClock.Name = "lblDigitalClock"
         Me.lblDCAmPm.AutoSize = True
-        Me.lblDCAmPm.Dock = System.Windows.Forms.DockStyle.Right
         Me.lblDCAmPm.Name = "lblDCAmPm"
         Me.lblDCAmPm.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.lblPrayerTime.Dock = System.Windows.Forms.DockStyle.Fill
