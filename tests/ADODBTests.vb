@@ -61,8 +61,8 @@ Public Class ADODBTests
     End Sub
 
     <Fact>
-    Public Sub CalendarRange_OnAnEmptyTable_RaisesAtMoveLast()
+    Public Sub CalendarRange_OnAnEmptyTable_CountsNoDays()
         goDBConnection = NewDatabase()
-        Assert.ThrowsAny(Of Exception)(Function() CalendarRange())
+        Assert.EndsWith("(0 days)", CalendarRange())
     End Sub
 End Class

@@ -39,13 +39,20 @@ Public Class ActivateTests
             If k = 6 Then iMth = 12 : iDay = 30
         Next
         Dim sFile As String
-        Using frm As New frmActivate
-            frm.Show()
-            frm.nudYear.Value = 2026
-            CallPrivate(frm, "cmdDateFile_Click", Nothing, EventArgs.Empty)
-            sFile = Split(frm.txtFileName.Text, "File Created: ")(1).Replace(" & .txt", "")
-            frm.Close()
-        End Using
+        ' The admin's machine may put the month before the day.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Using frm As New frmActivate
+                frm.Show()
+                frm.nudYear.Value = 2026
+                CallPrivate(frm, "cmdDateFile_Click", Nothing, EventArgs.Empty)
+                sFile = Split(frm.txtFileName.Text, "File Created: ")(1).Replace(" & .txt", "")
+                frm.Close()
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
 
         Dim conn As ADODB.Connection = NewJTConfigFiles()
         Using frm As New JT_Config.frmTimes, answerer As New MessageBoxAnswerer

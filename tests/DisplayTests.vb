@@ -64,8 +64,11 @@ Public Class DisplayTests
     End Sub
 
     <Fact>
-    Public Sub ASectionsSettingsReachItsPanel()
-        Dim frm As frmInterface = Display(12, 0, "Section3|Paper|Maroon", "Section3|Time-Size|40", "Section3|Title|Zuhr")
+    Public Sub ASectionsSettingsReachItsPanel_AndBlankNumbersFallBack()
+        Dim frm As frmInterface = Display(12, 0, "Section3|Paper|Maroon", "Section3|Time-Size|40", "Section3|Title|Zuhr",
+                                          "Date|Size|", "General|Show-Next-Time|", "Clock|Change-Face|")
+        Assert.Equal(10, frm.lblDate.Font.SizeInPoints)
+        Assert.Equal(1, gAppConfig.GEN_ShowNextTime)
         Assert.Equal("Zuhr", frm.lblS3Title.Text)
         Assert.Equal(Color.Maroon, frm.pnlSection3.BackColor)
         Assert.True(frm.lblS3Title.Font.Bold)

@@ -44,10 +44,12 @@ Public Class MessageTests
         AddMessage("Other days", dToday, dToday, "N", tDayStart, tDayEnd, sOtherDays)
         AddMessage("Default", dToday, dToday, "N", tDayStart, tDayEnd, "0123456", sDeft:="Y")
         AddMessage("Specific", dToday, dToday, "N", tDayStart, tDayEnd, "0123456", sSpecific:="Y")
+        goDBConnection.Execute("UPDATE Messages SET [Size] = NULL WHERE Title = 'Due'")
         LoadOwnMessages()
 
         Dim iFirst As Integer = GetMessage()
         Assert.Equal("Due", gMessageList(iFirst).Title)
+        Assert.Equal(12, gMessageList(iFirst).Size)
         DisplayMessage(iFirst)
         Dim iSecond As Integer = GetMessage()
         Assert.Equal("Never ends", gMessageList(iSecond).Title)

@@ -123,8 +123,8 @@ Public Class frmActivate
         cmdDateFile.Enabled = False     ' Disable Button
         ' The source window runs from the last day of the previous year to 15 January of the next
         ' year. For 2024 that is 31/12/2023 to 15/01/2025.
-        dStart = CDate("31/12/" & nudYear.Value - 1)
-        dStop = CDate("15/01/" & nudYear.Value + 1)
+        dStart = DateSerial(nudYear.Value - 1, 12, 31)
+        dStop = DateSerial(nudYear.Value + 1, 1, 15)
         dDate = dStop                   ' Export Min Starts At Source Stop Date
         dYear = dStart                  ' Export Max Starts At Source Start Date
         sFile = My.Application.Info.DirectoryPath & "\IslamicCalendar_" & nudYear.Value          ' Default Export File

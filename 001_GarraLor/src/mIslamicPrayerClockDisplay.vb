@@ -250,8 +250,8 @@ Module mIslamicPrayerClockDisplay
         V_Font = sFontName
     End Function
     Public Function V_FontSize(ByVal sFontSize As String) As String
-        ' A size that converts to 0 falls back to "10".
-        If CSng(sFontSize) = 0 Then
+        ' A size that reads as 0, blank included, falls back to "10".
+        If Val(sFontSize) = 0 Then
             V_FontSize = "10"
             Exit Function
         End If
@@ -272,15 +272,17 @@ Module mIslamicPrayerClockDisplay
         sIsl = ""
         lTotDt = 0
         lIslTotDt = 0
-        datFrom = Format(Date.Today, "dd/MM/yyyy")
+        datFrom = Date.Today
         datTo = datFrom
 
         sSQL = "SELECT Date, Day, Mth, Yr FROM Times Order By Date"
         rs.Open(sSQL, goDBConnection, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic)
         ' Moving to the last row before the first makes ADO fetch the whole set, so RecordCount is
-        ' filled in.
-        rs.MoveLast()
-        rs.MoveFirst()
+        ' filled in. An empty set has no last row to move to.
+        If Not rs.EOF Then
+            rs.MoveLast()
+            rs.MoveFirst()
+        End If
 
         If rs.RecordCount > 0 Then
             datFrom = rs.Fields("Date").Value
@@ -444,7 +446,7 @@ Module mIslamicPrayerClockDisplay
         If gAppConfig.GEN_Time_Separator.Length > 1 Then gAppConfig.GEN_Time_Separator = gAppConfig.GEN_Time_Separator.Substring(0, 1)
         gAppConfig.GEN_Am = RdINI("General", "Am", gsINIFile)
         gAppConfig.GEN_Pm = RdINI("General", "Pm", gsINIFile)
-        gAppConfig.GEN_ShowNextTime = RdINI("General", "Show-Next-Time", gsINIFile) & ""
+        gAppConfig.GEN_ShowNextTime = Val(RdINI("General", "Show-Next-Time", gsINIFile) & "")
         ' Values below 1 are raised to 1.
         If gAppConfig.GEN_ShowNextTime < 1 Then gAppConfig.GEN_ShowNextTime = 1
         gAppConfig.GEN_DateFormat = RdINI("Date", "Format", gsINIFile).Trim()
@@ -544,7 +546,7 @@ Module mIslamicPrayerClockDisplay
 
         gAppConfig.CLK_Face = RdINI("Clock", "Face", gsINIFile)
         gAppConfig.CLK_Picture = RdINI("Clock", "Picture", gsINIFile)
-        gAppConfig.CLK_Change_Face = RdINI("Clock", "Change-Face", gsINIFile)
+        gAppConfig.CLK_Change_Face = Val(RdINI("Clock", "Change-Face", gsINIFile))
         gAppConfig.CLK_Face_List = RdINI("Clock", "Face-List", gsINIFile)
 
         'Clock Symbol
@@ -847,7 +849,7 @@ Module mIslamicPrayerClockDisplay
             gMessageList(iRecords).Specific =
                  IIf(("" & rs.Fields("SpecificDtTm").Value).ToString().ToUpper() = "Y", True, False)
 
-            gMessageList(iRecords).Size = CSng("" & rs.Fields("Size").Value)
+            gMessageList(iRecords).Size = Val("" & rs.Fields("Size").Value)
             gMessageList(iRecords).Style = "" & rs.Fields("Style").Value
             gMessageList(iRecords).Font = "" & rs.Fields("Font").Value
             ' Defaults are filled in only for active rows: size 12, Regular, Arial, white paper
