@@ -6,8 +6,12 @@ Public Class JTConfigTests
     <Fact>
     Public Sub General_SaveAllWritesEachGroup_AndCloseWritesNothing()
         NewJTConfigFiles()
+        mLibrary.WrINI("Date", "Size", "", gsIniFile)
+        mLibrary.WrINI("Date2", "Size", "", gsIniFile)
         Using frm As New frmGeneral
             frm.Show()
+            frm.btnDTRefresh.PerformClick()
+            Assert.Equal(0D, frm.nudDT2Size.Value)
             Assert.Equal("Central Mosque", frm.txtORGName.Text)
             frm.txtORGName.Text = "Masjid Al-Noor"
             frm.nudDCSize.Value = 30
@@ -54,10 +58,12 @@ Public Class JTConfigTests
     End Sub
 
     <Fact>
-    Public Sub Messages_AddPutsTheNewRowInTheList()
+    Public Sub Messages_AddPutsTheNewRowInTheList_AndCopyAndClearWaitForOne()
         NewJTConfigFiles()
         Using frm As New frmMessages
             frm.Show()
+            frm.cmdMsgCopy.PerformClick()
+            frm.cmdMsgClear.PerformClick()
             frm.cmdMsgAdd.PerformClick()
             Assert.Equal(1, frm.lvwMessages.Items.Count)
             Assert.Equal("New Message", frm.lvwMessages.Items(0).Text)
@@ -97,7 +103,7 @@ Public Class JTConfigTests
             frm.cmdMsgPaste.PerformClick()
             Dim rs As ADODB.Recordset = conn.Execute("SELECT Title, Days FROM Messages WHERE ID = 2")
             Assert.Equal("First", rs.Fields("Title").Value)
-            Assert.Equal("1350", rs.Fields("Days").Value)
+            Assert.Equal("135", rs.Fields("Days").Value)
             frm.cmdMSGUndo.PerformClick()
             rs = conn.Execute("SELECT Title, Days FROM Messages WHERE ID = 2")
             Assert.Equal("Second", rs.Fields("Title").Value)

@@ -52,9 +52,9 @@ Partial Public Class frmGeneral
         Me.cboDTType.Text = RdINI("Date", "Date", gsIniFile)
         Me.txtDTFormat.Text = RdINI("Date", "Format", gsIniFile)
         Me.cboDTFont.Text = RdINI("Date", "Font", gsIniFile)
-        ' The stored size must be a whole number within the control's range before it can be
-        ' shown.
-        Me.nudDTSize.Value = CInt(RdINI("Date", "Size", gsIniFile))
+        ' The stored size is shown as a whole number within the control's range; a blank one reads
+        ' as 0.
+        Me.nudDTSize.Value = CInt(Val(RdINI("Date", "Size", gsIniFile)))
         Me.cboDTStyle.Text = RdINI("Date", "Style", gsIniFile)
         Me.cboDTPaper.Text = RdINI("Date", "Paper", gsIniFile)
         Me.cboDTInk.Text = RdINI("Date", "Ink", gsIniFile)
@@ -62,7 +62,7 @@ Partial Public Class frmGeneral
         Me.cboDT2Type.Text = RdINI("Date2", "Date", gsIniFile)
         Me.txtDT2Format.Text = RdINI("Date2", "Format", gsIniFile)
         Me.cboDT2Font.Text = RdINI("Date2", "Font", gsIniFile)
-        Me.nudDT2Size.Value = CInt(RdINI("Date2", "Size", gsIniFile))
+        Me.nudDT2Size.Value = CInt(Val(RdINI("Date2", "Size", gsIniFile)))
         Me.cboDT2Style.Text = RdINI("Date2", "Style", gsIniFile)
         Me.cboDT2Paper.Text = RdINI("Date2", "Paper", gsIniFile)
         Me.cboDT2Ink.Text = RdINI("Date2", "Ink", gsIniFile)

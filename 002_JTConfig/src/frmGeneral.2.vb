@@ -189,6 +189,7 @@ Partial Public Class frmGeneral
         ColorsToComboBox(cboACMnHandInk)
         ColorsToComboBox(cboACScHandInk)
         ColorsToComboBox(cboACCpInk)
+        ColorsToComboBox(cboACCirSInk)
         ' Fonts
         FontsToComboBox(cboGENFont)
         FontsToComboBox(cboDTFont)
@@ -241,8 +242,8 @@ Partial Public Class frmGeneral
         cboDTType.Text = RdINI("Date", "Date", gsIniFile)
         txtDTFormat.Text = RdINI("Date", "Format", gsIniFile)
         cboDTFont.Text = RdINI("Date", "Font", gsIniFile)
-        ' The Date Size entry must be a whole number that nudDTSize allows.
-        nudDTSize.Value = CInt(RdINI("Date", "Size", gsIniFile))
+        ' The Date Size entry is taken as a whole number that nudDTSize allows; blank reads as 0.
+        nudDTSize.Value = CInt(Val(RdINI("Date", "Size", gsIniFile)))
         cboDTStyle.Text = RdINI("Date", "Style", gsIniFile)
         cboDTPaper.Text = RdINI("Date", "Paper", gsIniFile)
         cboDTInk.Text = RdINI("Date", "Ink", gsIniFile)
@@ -252,7 +253,7 @@ Partial Public Class frmGeneral
         cboDT2Type.Text = RdINI("Date2", "Date", gsIniFile)
         txtDT2Format.Text = RdINI("Date2", "Format", gsIniFile)
         cboDT2Font.Text = RdINI("Date2", "Font", gsIniFile)
-        nudDT2Size.Value = CInt(RdINI("Date2", "Size", gsIniFile))
+        nudDT2Size.Value = CInt(Val(RdINI("Date2", "Size", gsIniFile)))
         cboDT2Style.Text = RdINI("Date2", "Style", gsIniFile)
         cboDT2Paper.Text = RdINI("Date2", "Paper", gsIniFile)
         cboDT2Ink.Text = RdINI("Date2", "Ink", gsIniFile)

@@ -14,16 +14,19 @@ Public Class frmInterface
         ' is closed.
         childForm = New frmGeneral
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
     Private Sub cmdSections_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSections.Click
         Dim childForm As System.Windows.Forms.Form = Nothing
         childForm = New frmSections
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
     Private Sub cmdMessages_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMessages.Click
         Dim childForm As System.Windows.Forms.Form = Nothing
         childForm = New frmMessages
         childForm.ShowDialog()
+        childForm.Dispose()
 
     End Sub
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
@@ -52,6 +55,7 @@ Public Class frmInterface
         Dim childForm As System.Windows.Forms.Form = Nothing
         childForm = New frmTimes
         childForm.ShowDialog()
+        childForm.Dispose()
     End Sub
     Private Sub lblHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblHelp.LinkClicked
         Dim sLink As String = ""

@@ -8,6 +8,7 @@ Partial Public Class frmMessages
 #Region "Top Buttons and listview"
     Private Sub cmdMsgClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMsgClear.Click
         Dim lConn As ADODB.Recordset = Nothing
+        If txtMsgID.Text = "" Then Exit Sub
 
         'ui first
         chkMSGActive.Checked = False
@@ -41,8 +42,7 @@ Partial Public Class frmMessages
 
         Dim sNow As String = CStr(Now())
 
-        ' Val("") is 0, so with no message shown this targets ID 0. CLng keeps the value spliced
-        ' into the SQL numeric. For example, "12abc" becomes 12.
+        ' CLng keeps the value spliced into the SQL numeric. For example, "12abc" becomes 12.
         Dim sSQL As String = "UPDATE Messages SET     " &
                              "Messages.Active = 'N', Messages.Deft = 'N', Messages.Title = '', Messages.Message = '', " &
                              "    Messages.Font = '', Messages.Style = '', Messages.[Size] = 0, Messages.Ink = '', Messages.Paper = '', " &
@@ -59,6 +59,7 @@ Partial Public Class frmMessages
     End Sub
 
     Private Sub cmdMsgCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMsgCopy.Click
+        If txtMsgID.Text = "" Then Exit Sub
         mClip.ID = txtMsgID.Text
         mClip.Active = chkMSGActive.Checked
         mClip.Title = txtMsgTitle.Text
@@ -105,6 +106,7 @@ Partial Public Class frmMessages
     ''' </summary>
     Private Sub cmdMsgPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMsgPaste.Click
         Dim tmp As String
+        If txtMsgID.Text = "" Then Exit Sub
 
         'save current screen fields
         mUndo.ID = txtMsgID.Text
@@ -159,9 +161,11 @@ Partial Public Class frmMessages
         dtpMsgStopDt.Value = mClip.EndDate
         dtpMsgStopTm.Value = mClip.EndTime
         chkMsgNever.Checked = mClip.EndNever
-        ' Boxes are only ever ticked here, never cleared, so days already ticked on screen stay
-        ' ticked. The day string written below is the pasted days plus those. An empty Days leaves
-        ' every box as it was.
+        ' The boxes are cleared first, so the day string written below is the pasted days alone. An
+        ' empty Days leaves every box clear.
+        For Each chkDay As CheckBox In {chkMsgSun, chkMsgMon, chkMsgTue, chkMsgWed, chkMsgThu, chkMsgFri, chkMsgSat}
+            chkDay.Checked = False
+        Next
         If mClip.Days <> "" Then            'This says: at least one day is set
             'start cycle through the days
             Dim aryDays As String() = Array.ConvertAll(mClip.Days.ToCharArray(), Function(c) CStr(c))    'Split the days into 0-based array 

@@ -66,6 +66,7 @@ Partial Public Class frmMessages
             oRs.Update()
 
         End If
+        oRs.Close()
 
         ' The notice is shown whether or not a row was updated.
         lblSaved.Visible = True

@@ -1302,7 +1302,7 @@ Partial Class frmSections
         'lblHelp
         '
         Me.lblHelp.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblHelp.Location = New System.Drawing.Point(12, 454)
+        Me.lblHelp.Location = New System.Drawing.Point(12, 430)
         Me.lblHelp.Name = "lblHelp"
         Me.lblHelp.Size = New System.Drawing.Size(268, 17)
         Me.lblHelp.TabIndex = 550

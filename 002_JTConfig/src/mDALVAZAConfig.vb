@@ -104,6 +104,7 @@ Module mDALVAZAConfig
         For Each afm In afmArr
             cbo.Items.Add(afm.Name.ToString())
         Next
+        iFonts.Dispose()
     End Sub
 
     Public Sub ColorsToComboBox(ByRef cbo As ComboBox)
