@@ -1,4 +1,0 @@
-Partial Class frmGeneral
-    Inherits System.Windows.Forms.Form
-
-End Class
