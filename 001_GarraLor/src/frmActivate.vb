@@ -148,7 +148,7 @@ Public Class frmActivate
             nY2 = sBY.Substring(1, 1)
             nY3 = sBY.Substring(2, 1)
             nY4 = sBY.Substring(3, 1)
-            sINS = txtKey.Text.Replace("-", "")   ' Start To Job The File Name
+            sINS = txtKey.Text.Replace("-", "")   ' Start To Build The File Name
             sHeader = "; GarraLor.Com: " & CStr(nudYear.Value) & " Islamic Calendar File" ' the Top Header Block Begin
             If sINS.Length > 0 Then
                 sHeader = sHeader & vbCrLf & "; For Installation Key: " & txtKey.Text         ' Append Key To Heeder

@@ -1,5 +1,4 @@
 Imports System.IO.File
-Imports GetAppPath.All
 Imports System
 Imports System.Windows.Forms
 
@@ -123,8 +122,7 @@ Partial Public Class frmInterface
     Private secsinMn As Integer = 60
     Private secsinHr As Integer = 3600
     ''' <summary>
-    ''' 43200 is 12 * 3600 and 86400 is 24 * 3600, so 43200 must stay exactly half of 86400. They
-    ''' are fields, not constants, so nothing stops them being reassigned.
+    ''' Seconds in 12 hours (12 * 3600) and in a day (24 * 3600).
     ''' </summary>
     Private secsin12Hr As Integer = 43200
     Private secsin24Hr As Integer = 86400

@@ -322,7 +322,7 @@ Module mIslamicPrayerClockDisplay
         Dim rs As Recordset = New Recordset
         Dim datDate As Date
         Dim i As Integer
-        Dim sSQL, sSep, S As String
+        Dim sSQL, sSep As String
 
         If sDate = "" Then
             datDate = gAppConfig.CLK_Date
@@ -843,11 +843,9 @@ Module mIslamicPrayerClockDisplay
             gMessageList(iRecords).Alignment = "" & rs.Fields("Align").Value
             gMessageList(iRecords).Filename = "" & rs.Fields("Filename").Value
             gMessageList(iRecords).Type = "" & rs.Fields("MsgTy").Value
-            gMessageList(iRecords).Filename = "" & rs.Fields("Filename").Value
-            gMessageList(iRecords).Type = "" & rs.Fields("MsgTy").Value
 
             gMessageList(iRecords).Specific =
-                 IIf(("" & rs.Fields("SpecificDtTm").Value).ToString().ToUpper() = "Y", True, False)
+                 IIf(("" & rs.Fields("SpecificDtTm").Value).ToUpper() = "Y", True, False)
 
             gMessageList(iRecords).Size = Val("" & rs.Fields("Size").Value)
             gMessageList(iRecords).Style = "" & rs.Fields("Style").Value

@@ -90,7 +90,7 @@ Partial Public Class frmGeneral
         WrINI("General", "Ink", Me.cboGENInk.Text, gsIniFile)
         WrINI("General", "Paper", Me.cboGENPaper.Text, gsIniFile)
         ' Joined in the "width,height" form the refresh splits, so 800 and 600 give "800,600".
-        sTemp = CStr(Me.nudGENWsWidth.Value) & "," & CStr(Me.nudGENWsHeight.Value)
+        sTemp = Me.nudGENWsWidth.Value & "," & Me.nudGENWsHeight.Value
         WrINI("General", "Size", sTemp, gsIniFile)
         WrINI("General", "Days", Me.txtGENDaysOfWeek.Text, gsIniFile)
         WrINI("General", "Am", Me.txtGENAMIndicator.Text, gsIniFile)
@@ -102,7 +102,7 @@ Partial Public Class frmGeneral
         sTemp = RdINI("General", "Flash", gsIniFile)
         WrINI("General", "Flash", Me.nudGENFlashTime.Value & Mid(sTemp, InStr(sTemp & ",", ",")), gsIniFile)
         ' Stored as the word Yes or No, which is the value passed to INI_Yes on refresh.
-        WrINI("General", "Show-Default-Message", CStr(IIf(Me.chkShowDefMsg.Checked, "Yes", "No")), gsIniFile)
+        WrINI("General", "Show-Default-Message", IIf(Me.chkShowDefMsg.Checked, "Yes", "No"), gsIniFile)
 
     End Sub
 

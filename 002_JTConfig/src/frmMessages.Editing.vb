@@ -6,7 +6,6 @@ Partial Public Class frmMessages
         Dim lstItm As ListViewItem
         Dim lngClkId As Long = 0
         Dim rsTmp As ADODB.Recordset
-        Dim asTmp() As String = Nothing
         Dim sMsgTxt As String
         Dim sMTy As String
         ' Needs a selected item, or Item(0) throws. Load selects the first item before calling
@@ -76,7 +75,7 @@ Partial Public Class frmMessages
                 cboAlign.Text = "" & .Fields("Align").Value
                 ' Only this flag is compared without regard to case. The others must be an
                 ' uppercase "Y".
-                chkSpecific.Checked = IIf(("" & .Fields("SpecificDtTm").Value).ToString.ToUpper = "Y", True, False)
+                chkSpecific.Checked = IIf(("" & .Fields("SpecificDtTm").Value).ToUpper = "Y", True, False)
                 ' A null date or time shows the current moment.
                 dtpMsgStartDt.Value = IIf(.Fields("StartDate").Value Is DBNull.Value, Now(), .Fields("StartDate").Value)
                 dtpMsgStartTm.Value = IIf(.Fields("StartTime").Value Is DBNull.Value, Now(), .Fields("StartTime").Value)
@@ -381,7 +380,6 @@ Partial Public Class frmMessages
     End Sub
 
     Private Sub cmdMsgAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMsgAdd.Click
-        Dim rsRec As New Recordset
         Dim sSql As String = ""
         ' Add the new tag to the Database and to the List.
         sSql = "INSERT INTO Messages ( Active, Title, Deft, EndNever, Days ) VALUES ( 'Y', 'New Message', 'N', 'N', '' )"

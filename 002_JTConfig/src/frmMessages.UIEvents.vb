@@ -40,8 +40,6 @@ Partial Public Class frmMessages
         nudMsgDispFor.Value = 0
         nudMsgInterval.Value = 0
 
-        Dim sNow As String = CStr(Now())
-
         ' CLng keeps the value spliced into the SQL numeric. For example, "12abc" becomes 12.
         Dim sSQL As String = "UPDATE Messages SET     " &
                              "Messages.Active = 'N', Messages.Deft = 'N', Messages.Title = '', Messages.Message = '', " &

@@ -14,10 +14,10 @@ Partial Public Class frmSections
         ' keep an empty title.
         If oControl.Tag <> "" Then
             sToolTip = Split(oControl.Tag, ";")
-            sTitle = sToolTip(0).ToString
+            sTitle = sToolTip(0)
             ' A Tag with no ";" splits into a single part, and reading index 1 then throws
             ' IndexOutOfRangeException. Any text after a second ";" is ignored.
-            sText = sToolTip(1).ToString
+            sText = sToolTip(1)
         End If
         If sTitle <> "" Then
             Exit Sub

@@ -233,8 +233,8 @@ Looper:
         sTime = sHr & sSep & sMn
     End Function
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim rs As New ADODB.Recordset, sDate As String, sS1h As String, sS1m As String, sS2h As String, sS2m As String, sS3h As String, sS3m As String
-        Dim sS4h As String, sS4m As String, sS5h As String, sS5m As String, sS6h As String, sS6m As String
+        Dim rs As New ADODB.Recordset, sDate As String, sS1h As String, sS2h As String, sS3h As String
+        Dim sS4h As String, sS5h As String, sS6h As String
         Dim sSql As String = "", iDoW As Integer, iPos As Integer, iErrs As Integer, sDay As String, iWeekDay As Integer
         Dim sLine() As String
         rs.LockType = LockTypeEnum.adLockOptimistic : rs.CursorType = CursorTypeEnum.adOpenKeyset

@@ -80,7 +80,7 @@ Module mDALVAZAConfig
         ReDim sArray(6)
         For iLoop = 1 To 6
             ' Each title carries a trailing space, which PrayerNames2Combo does not add.
-            sArray(iLoop) = RdINI("Section" & CStr(iLoop), "Title", gsIniFile) & " "
+            sArray(iLoop) = RdINI("Section" & iLoop, "Title", gsIniFile) & " "
         Next iLoop
     End Sub
 
@@ -90,7 +90,7 @@ Module mDALVAZAConfig
     Public Sub PrayerNames2Combo(ByRef cbo As ComboBox)
         Dim iLoop As Integer = 0
         For iLoop = 1 To 6
-            cbo.Items.Add(RdINI("Section" & CStr(iLoop), "Title", gsIniFile))
+            cbo.Items.Add(RdINI("Section" & iLoop, "Title", gsIniFile))
         Next iLoop
     End Sub
 
@@ -102,20 +102,19 @@ Module mDALVAZAConfig
         Dim afmArr As Drawing.FontFamily() = iFonts.Families
         Dim afm As Drawing.FontFamily
         For Each afm In afmArr
-            cbo.Items.Add(afm.Name.ToString())
+            cbo.Items.Add(afm.Name)
         Next
         iFonts.Dispose()
     End Sub
 
     Public Sub ColorsToComboBox(ByRef cbo As ComboBox)
-        Dim int As KnownColor
-        Dim cs As New List(Of String)
+        Dim kcColour As KnownColor
         Dim names() As String = System.Enum.GetNames(GetType(KnownColor))
         For Each name As String In names
-            int = CType([Enum].Parse(GetType(KnownColor), name), KnownColor)
+            kcColour = [Enum].Parse(GetType(KnownColor), name)
             ' Skips Transparent and the system colours listed before it in KnownColor; every later
             ' member is kept.
-            If int > KnownColor.Transparent Then
+            If kcColour > KnownColor.Transparent Then
                 cbo.Items.Add(name)
             End If
         Next name
