@@ -79,7 +79,7 @@ Partial Public Class frmInterface
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuMaximise = New System.Windows.Forms.ToolStripMenuItem()
-        Me.munMinimise = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuMinimise = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuResizable = New System.Windows.Forms.ToolStripMenuItem()
         Me.SuspendLayout()
@@ -371,7 +371,7 @@ Partial Public Class frmInterface
         '
         'cmsPopUp
         '
-        Me.cmsPopUp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPopUpConfig, Me.mnuPopUpReload, Me.mnuPopUpEditINI, Me.mnuPopUpSep1, Me.mnuPopUpActivate, Me.mnuPopUpSep2, Me.mnuHelp, Me.mnuAbout, Me.ToolStripSeparator1, Me.mnuExit, Me.mnuMaximise, Me.munMinimise, Me.ToolStripSeparator2, Me.mnuResizable})
+        Me.cmsPopUp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPopUpConfig, Me.mnuPopUpReload, Me.mnuPopUpEditINI, Me.mnuPopUpSep1, Me.mnuPopUpActivate, Me.mnuPopUpSep2, Me.mnuHelp, Me.mnuAbout, Me.ToolStripSeparator1, Me.mnuExit, Me.mnuMaximise, Me.mnuMinimise, Me.ToolStripSeparator2, Me.mnuResizable})
         Me.cmsPopUp.Name = "cmsPopUp"
         Me.mnuPopUpConfig.Name = "mnuPopUpConfig"
         Me.mnuPopUpConfig.Text = "Config"
@@ -392,8 +392,8 @@ Partial Public Class frmInterface
         Me.mnuExit.Text = "Exit"
         Me.mnuMaximise.Name = "mnuMaximise"
         Me.mnuMaximise.Text = "Maximise"
-        Me.munMinimise.Name = "munMinimise"
-        Me.munMinimise.Text = "Minimise"
+        Me.mnuMinimise.Name = "mnuMinimise"
+        Me.mnuMinimise.Text = "Minimise"
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.mnuResizable.Name = "mnuResizable"
         Me.mnuResizable.Text = "Resizable"

@@ -101,7 +101,7 @@ Partial Public Class frmInterface
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMaximise As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents munMinimise As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMinimise As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuResizable As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmrPryrNtice As System.Windows.Forms.Timer

@@ -224,13 +224,13 @@ Partial Public Class frmMessages
         lblPreview.Font = New Font(sFontNam, fFontSiz, eFontStl)
     End Sub
 
-    Private Sub fmessages_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMessages_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The form opens this connection in Load and closes it here.
         goDBConnection.Close()
         goDBConnection = Nothing
     End Sub
 
-    Private Sub fmessages_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMessages_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ttA.Active = gbShowToolTips
         goDBConnection = New Connection
         goDBConnection.ConnectionString = gsDBCString

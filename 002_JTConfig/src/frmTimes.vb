@@ -164,30 +164,30 @@ Looper:
     ''' Writes the iDay, iMth and iYr values for one date, adding the row if the date is absent.
     ''' </summary>
     Private Sub AddNewDate(ByVal dDt As Date, ByVal iDay As Integer, ByVal iMth As Integer, ByVal iYr As Integer)
-        Dim rsJk As New ADODB.Recordset, sSql As String
-        rsJk.LockType = ADODB.LockTypeEnum.adLockOptimistic : rsJk.CursorType = ADODB.CursorTypeEnum.adOpenKeyset
+        Dim rsTimes As New ADODB.Recordset, sSql As String
+        rsTimes.LockType = ADODB.LockTypeEnum.adLockOptimistic : rsTimes.CursorType = ADODB.CursorTypeEnum.adOpenKeyset
         sSql = "SELECT * FROM Times WHERE Date = #" & Format(dDt, "MM/dd/yyyy") & "#"
-        rsJk.Open(sSql, goDBConnection)
-        If (rsJk.RecordCount = 0) Then rsJk.AddNew() : rsJk.Fields("Date").Value = dDt
-        rsJk.Fields("Day").Value = iDay : rsJk.Fields("Mth").Value = iMth : rsJk.Fields("Yr").Value = iYr
+        rsTimes.Open(sSql, goDBConnection)
+        If (rsTimes.RecordCount = 0) Then rsTimes.AddNew() : rsTimes.Fields("Date").Value = dDt
+        rsTimes.Fields("Day").Value = iDay : rsTimes.Fields("Mth").Value = iMth : rsTimes.Fields("Yr").Value = iYr
 
         ' Empty time fields are set to "0" so the loader shows the day as 00:00 rather than a
         ' blank.
-        If ("" & rsJk.Fields("S1h").Value) = "" Then rsJk.Fields("S1h").Value = "0"
-        If ("" & rsJk.Fields("S1m").Value) = "" Then rsJk.Fields("S1m").Value = "0"
-        If ("" & rsJk.Fields("S2h").Value) = "" Then rsJk.Fields("S2h").Value = "0"
-        If ("" & rsJk.Fields("S2m").Value) = "" Then rsJk.Fields("S2m").Value = "0"
-        If ("" & rsJk.Fields("S3h").Value) = "" Then rsJk.Fields("S3h").Value = "0"
-        If ("" & rsJk.Fields("S3m").Value) = "" Then rsJk.Fields("S3m").Value = "0"
-        If ("" & rsJk.Fields("S4h").Value) = "" Then rsJk.Fields("S4h").Value = "0"
-        If ("" & rsJk.Fields("S4m").Value) = "" Then rsJk.Fields("S4m").Value = "0"
-        If ("" & rsJk.Fields("S5h").Value) = "" Then rsJk.Fields("S5h").Value = "0"
-        If ("" & rsJk.Fields("S5m").Value) = "" Then rsJk.Fields("S5m").Value = "0"
-        If ("" & rsJk.Fields("S6h").Value) = "" Then rsJk.Fields("S6h").Value = "0"
-        If ("" & rsJk.Fields("S6m").Value) = "" Then rsJk.Fields("S6m").Value = "0"
+        If ("" & rsTimes.Fields("S1h").Value) = "" Then rsTimes.Fields("S1h").Value = "0"
+        If ("" & rsTimes.Fields("S1m").Value) = "" Then rsTimes.Fields("S1m").Value = "0"
+        If ("" & rsTimes.Fields("S2h").Value) = "" Then rsTimes.Fields("S2h").Value = "0"
+        If ("" & rsTimes.Fields("S2m").Value) = "" Then rsTimes.Fields("S2m").Value = "0"
+        If ("" & rsTimes.Fields("S3h").Value) = "" Then rsTimes.Fields("S3h").Value = "0"
+        If ("" & rsTimes.Fields("S3m").Value) = "" Then rsTimes.Fields("S3m").Value = "0"
+        If ("" & rsTimes.Fields("S4h").Value) = "" Then rsTimes.Fields("S4h").Value = "0"
+        If ("" & rsTimes.Fields("S4m").Value) = "" Then rsTimes.Fields("S4m").Value = "0"
+        If ("" & rsTimes.Fields("S5h").Value) = "" Then rsTimes.Fields("S5h").Value = "0"
+        If ("" & rsTimes.Fields("S5m").Value) = "" Then rsTimes.Fields("S5m").Value = "0"
+        If ("" & rsTimes.Fields("S6h").Value) = "" Then rsTimes.Fields("S6h").Value = "0"
+        If ("" & rsTimes.Fields("S6m").Value) = "" Then rsTimes.Fields("S6m").Value = "0"
 
-        rsJk.Update()
-        rsJk.Close()
+        rsTimes.Update()
+        rsTimes.Close()
     End Sub
 
     Private Function Char2Num(ByVal sCharList As String, ByVal sChar As String) As Integer
@@ -305,9 +305,9 @@ Looper:
     End Sub
     Private Sub btnBulkSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBulkSave.Click
         Dim sDate As String = "", sEndDate As String = ""
-        Dim rsJk As New ADODB.Recordset, sColumn As String = "", sSql As String = ""
+        Dim rsTimes As New ADODB.Recordset, sColumn As String = "", sSql As String = ""
         Dim dDoW As Date
-        rsJk.LockType = ADODB.LockTypeEnum.adLockOptimistic : rsJk.CursorType = ADODB.CursorTypeEnum.adOpenKeyset
+        rsTimes.LockType = ADODB.LockTypeEnum.adLockOptimistic : rsTimes.CursorType = ADODB.CursorTypeEnum.adOpenKeyset
         sDate = Format(dtpStartDate.Value, "dd/MM/yyyy")
         sEndDate = Format(dtpEndDate.Value, "dd/MM/yyyy")
         If cboPrayer.Text <> "" Then
@@ -319,13 +319,13 @@ Looper:
             ' in the current culture.
             While CDate(sDate) <= CDate(sEndDate)
                 sSql = "SELECT * FROM Times WHERE Date = #" & Format(CDate(sDate), "MM/dd/yyyy") & "#"
-                rsJk.Open(sSql, goDBConnection)
-                If rsJk.RecordCount = 0 Then rsJk.AddNew() : rsJk.Fields("Date").Value = CDate(sDate)
+                rsTimes.Open(sSql, goDBConnection)
+                If rsTimes.RecordCount = 0 Then rsTimes.AddNew() : rsTimes.Fields("Date").Value = CDate(sDate)
                 ' txtTime is read by position: characters 1-2 are hours and 4-5 are minutes.
-                rsJk.Fields(sColumn & "h").Value = Mid(txtTime.Text, 1, 2)
-                rsJk.Fields(sColumn & "m").Value = Mid(txtTime.Text, 4, 2)
-                rsJk.Update()
-                rsJk.Close()
+                rsTimes.Fields(sColumn & "h").Value = Mid(txtTime.Text, 1, 2)
+                rsTimes.Fields(sColumn & "m").Value = Mid(txtTime.Text, 4, 2)
+                rsTimes.Update()
+                rsTimes.Close()
                 dDoW = CDate(sDate)
                 sDate = dDoW.AddDays(1)
             End While
